@@ -3,7 +3,7 @@ Public Class Dialog2
     Private Sub Dialog2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The number in tScale follows the control name, not the screen order; Opt4 is drawn at
         ' the top. A value outside 0 to 7 leaves every option unchecked.
-        Select Case Form1.CTL.tScale
+        Select Case Form1.ControlTable.tScale
             Case 0
                 Opt0.Checked = True
             Case 1
@@ -45,7 +45,7 @@ Public Class Dialog2
         ElseIf opt7.Checked Then
             ti = 7
         End If
-        Form1.CTL.tScale = ti
+        Form1.ControlTable.tScale = ti
         DialogResult = DialogResult.OK
         Close()
     End Sub

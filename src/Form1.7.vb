@@ -21,11 +21,11 @@ Partial Public Class Form1
         ' The header goes out only on the first write after TflOut is cleared. procSelectScale
         ' clears it together with a new TflNam, so each backup file starts with its own scale's
         ' header. Append is False here, so an existing file at TflNam is replaced.
-        If (TflOut = False) Then
+        If (ControlTable.TflOut = False) Then
             ' no headding on first line
-            oData = fHeader(tScale) & vbCrLf
-            My.Computer.FileSystem.WriteAllText(TflNam, oData, False, SerialEncoding)
-            TflOut = True
+            oData = fHeader(ControlTable.tScale) & vbCrLf
+            My.Computer.FileSystem.WriteAllText(ControlTable.TflNam, oData, False, SerialEncoding)
+            ControlTable.TflOut = True
         End If
 
         oData = ""
@@ -37,7 +37,7 @@ Partial Public Class Form1
         Next
         ' Last data is not seperated
         oData = oData & stData(idx) & vbCrLf
-        My.Computer.FileSystem.WriteAllText(TflNam, oData, True, SerialEncoding)
+        My.Computer.FileSystem.WriteAllText(ControlTable.TflNam, oData, True, SerialEncoding)
 
     End Sub
 #End Region
@@ -84,7 +84,7 @@ Partial Public Class Form1
                         ' is still added below.
                         If j = Commands320.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -137,7 +137,7 @@ Partial Public Class Form1
                         Debug.Print("1[89]0:Header : " & Commands190(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands190.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -188,7 +188,7 @@ Partial Public Class Form1
                         Debug.Print("[79]80:Header : " & Commands980(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands980.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -198,7 +198,7 @@ Partial Public Class Form1
                         ' Data "DT"は測定部位
                         If (Commands980(j) = "DT") Then
                             Debug.Print("DT? : " & Commands980(j))
-                            If (DeviceState.Mode = 0) Then
+                            If (ControlTable.Mode = 0) Then
                                 ' Analyze Mode
                                 If (sArr(k) = "Da") Then
                                     Debug.Print("Da? : " & sArr(k) & "i=" & CStr(i) & "j=" & CStr(j) & "k=" & CStr(k))
@@ -248,7 +248,7 @@ Partial Public Class Form1
                         Debug.Print("250:Header : " & Commands250(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands250.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -296,7 +296,7 @@ Partial Public Class Form1
                         Debug.Print("217:Header : " & Commands217(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands217.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -346,7 +346,7 @@ Partial Public Class Form1
                         Debug.Print("430:Header : " & Commands430(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands430.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -393,7 +393,7 @@ Partial Public Class Form1
                         Debug.Print("270:Header : " & Commands270(j) & " data : " & sArr(k) & " cnt = " & CStr(k))
                         If j = Commands270.Length - 1 Then
                             Debug.Print("CS Found ! : " & sArr(k))
-                            flDatAna = False
+                            ControlTable.flDatAna = False
                             recieveText = ""
                             Exit For
                         End If
@@ -430,7 +430,7 @@ Partial Public Class Form1
         '
         ' output headder rec. to RAW Data file
         '
-        oData = fHeader(tScale) & vbCrLf
+        oData = fHeader(ControlTable.tScale) & vbCrLf
         ' Append is False, so the file is rebuilt from datArr on every call.
         My.Computer.FileSystem.WriteAllText(fName, oData, False, SerialEncoding)
         ' proc for ret. str. array
@@ -461,7 +461,7 @@ Partial Public Class Form1
     Private Sub updMesInf(ByVal stData() As String)
         ' tScale picks the ArIx row, so it must be 0 to 7. stData must reach the largest position
         ' in that row.
-        Dim idx As Integer = tScale
+        Dim idx As Integer = ControlTable.tScale
         ' declare element index no for every measuring scale
         ' DC-320 added 2011/06/17
         ' MC-190 changed 2015/07/27
@@ -533,7 +533,7 @@ Partial Public Class Form1
 
         ' Body type codes differ by scale. Only MC-190 in Mode 2 uses 4 and 3, and only tScale 4
         ' maps 5 to index 2. Unknown codes clear the selection.
-        If idx = 1 And DeviceState.Mode = 2 Then
+        If idx = 1 And ControlTable.Mode = 2 Then
             ' Body Type for MC-190
             If stData(ArIx(idx)(5)) = "4" Then
                 ' Pregnant
@@ -546,7 +546,7 @@ Partial Public Class Form1
             End If
         Else
             ' Body Type for other scales but MC-190
-            If tScale = 4 Then
+            If ControlTable.tScale = 4 Then
                 If stData(ArIx(idx)(5)) = "5" Then
                     ' Athletes
                     Body_type.SelectedIndex = 2
@@ -576,7 +576,7 @@ Partial Public Class Form1
         Select Case idx
             Case 1
                 ' for MC-190
-                If DeviceState.Mode = 2 Then
+                If ControlTable.Mode = 2 Then
                     Label43.Text = "出産予定日"
                     ' An empty date field shows today. Otherwise the month is read from characters
                     ' 0-1 and the day from 3-4, so the field needs at least five characters; e.g.
@@ -653,19 +653,19 @@ Partial Public Class Form1
     '   Extended    : None
     '---------------------------------------------------------------------------------------
     Private Sub procSelectScale(sca As Integer)
-        tScale = sca
+        ControlTable.tScale = sca
         Colon.Visible = False
         Status_Box.Visible = False
         ' The rest runs only when the scale differs from the saved one, so picking the current
         ' scale again keeps the port and the backup file. tScale is set first so that the calls
         ' below see the new scale.
-        If (tScale <> My.Settings.tScale) Then
-            My.Settings.tScale = tScale
+        If (ControlTable.tScale <> My.Settings.tScale) Then
+            My.Settings.tScale = ControlTable.tScale
             ' 1. set connected Scale 
-            setConnectedScale(tScale)
+            setConnectedScale(ControlTable.tScale)
 
             ' 2. re-display Scale Name
-            redispScaleName(tScale)
+            redispScaleName(ControlTable.tScale)
             ' 3. re-init bckUp Data
             retrimID()
             ' This runs after setConnectedScale, which may have moved Mode to 1, so the probe
@@ -673,8 +673,8 @@ Partial Public Class Form1
             checkConnect()
             ' Clearing TflOut makes the next putTempFile write the header into the new file from
             ' chkBupFile.
-            TflOut = False
-            TflNam = chkBupFile(tScale)
+            ControlTable.TflOut = False
+            ControlTable.TflNam = chkBupFile(ControlTable.tScale)
         End If
     End Sub
     '---------------------------------------------------------------------------------------
@@ -690,11 +690,11 @@ Partial Public Class Form1
         ' Display Scale Name
         '-------------------------------------------------------------------------
 
-        sBuf = My.Resources.sTiTle & " " & tSclName(sca) & " " & tMesmd(Mode)
+        sBuf = My.Resources.sTiTle & " " & tSclName(sca) & " " & tMesmd(ControlTable.Mode)
         ' The data file name is appended only when one is set, giving title, scale name, mode
         ' name, " - " and DflNam.
-        If DflNam <> "" Then
-            sBuf = sBuf & " - " & DflNam
+        If ControlTable.DflNam <> "" Then
+            sBuf = sBuf & " - " & ControlTable.DflNam
         End If
         ' Display Setting Name
         Me.Text = sBuf
@@ -715,7 +715,7 @@ Partial Public Class Form1
         ' mask accept.
         Dim tVal As String = StrConv(ID_No.Text, vbNarrow, 0)
         ' Scales 4 to 7 use 16-digit IDs; all others use 10 digits.
-        If ((tScale = 4) Or (tScale = 5) Or (tScale = 6) Or (tScale = 7)) Then
+        If ((ControlTable.tScale = 4) Or (ControlTable.tScale = 5) Or (ControlTable.tScale = 6) Or (ControlTable.tScale = 7)) Then
             ' Left-pad with zeros and keep the last 16 characters, e.g. "123" becomes
             ' "0000000000000123". A longer ID keeps only its last 16 characters.
             iBuf = "0000000000000000" & Trim(tVal)
@@ -760,7 +760,7 @@ Partial Public Class Form1
         OpenPort()
         ' Each mode has its own probe command, and modes 1 and 3 share "M1". Any other Mode value
         ' reopens the port but sends nothing.
-        Select Case Mode
+        Select Case ControlTable.Mode
             Case 0
                 ' Check Connection
                 ForceSendCmd(cmdNPCmd)
@@ -915,11 +915,11 @@ Partial Public Class Form1
         If (typ <> 1) Then
             ' Mode 2 pairs with PCMaternityMenuItem, which only MC-190 enables. For any other
             ' scale the mode falls back to 1, is saved to settings, and the title is redrawn.
-            If (Mode = 2) Then
+            If (ControlTable.Mode = 2) Then
                 My.Settings.Mode = 1
-                Mode = 1
-                setStartMode(Mode)
-                redispScaleName(tScale)
+                ControlTable.Mode = 1
+                setStartMode(ControlTable.Mode)
+                redispScaleName(ControlTable.tScale)
             End If
         End If
         '----------------------------------------------------------------------------
@@ -928,11 +928,11 @@ Partial Public Class Form1
         If ((typ <> 3) And (typ <> 5) And (typ <> 7)) Then
             ' Mode 3 pairs with PCLengthMode, which only DC-250, DC-217 and DC-270 enable. Other
             ' scales fall back to Mode 1.
-            If (Mode = 3) Then
+            If (ControlTable.Mode = 3) Then
                 My.Settings.Mode = 1
-                Mode = 1
-                setStartMode(Mode)
-                redispScaleName(tScale)
+                ControlTable.Mode = 1
+                setStartMode(ControlTable.Mode)
+                redispScaleName(ControlTable.tScale)
             End If
         End If
         '----------------------------------------------------------------------------
@@ -1012,7 +1012,7 @@ Partial Public Class Form1
 
         isGoalFat.Text = ""
         isAthIdx.Text = ""
-        Select Case tScale
+        Select Case ControlTable.tScale
             Case 0, 1, 4
                 ' MC-180, MC-190, MC-780
                 FrontRightLabel.Text = ""
@@ -1058,16 +1058,16 @@ Partial Public Class Form1
     Private Sub EndProc(ByVal psw As Boolean)
 
         ' Cleared whatever psw is.
-        datRecMode = False  ' if accidentaly happened, exit Data record Mode
+        ControlTable.datRecMode = False  ' if accidentaly happened, exit Data record Mode
         If (bgWorker1.IsBusy = True) Then
             ' CancelAsync only requests the stop; the worker may still be running when EndProc
             ' returns.
             bgWorker1.CancelAsync()
         End If
         ' The stop command "q" is sent only when not printing and when Mode is not 0.
-        If (printMode = False) Then
+        If (ControlTable.printMode = False) Then
             ' Stop Mode Change Measure
-            If Mode <> 0 Then ForceSendCmd("q")
+            If ControlTable.Mode <> 0 Then ForceSendCmd("q")
         End If
         ' With psw True only the stop steps run, and the buttons, menu and status stay as they
         ' are. staSca is reset to -1 in both cases.
@@ -1079,7 +1079,7 @@ Partial Public Class Form1
             dspStaMsg(8)    ' 'スタンバイ'
             notStatus(6)
         End If
-        staSca = -1
+        ControlTable.staSca = -1
     End Sub
 
     '---------------------------------------------------------------------------------------
