@@ -122,9 +122,6 @@ Partial Public Class Form1
         SendQueue1 = New Queue
         SendQueue2 = New Queue
         ID_No.Text = My.Settings.ID_number
-        ' This assignment replaces the settings value read just above, so the form opens showing
-        ' ID 0000000001.
-        ID_No.Text = "0000000001"
 
         retrimID()
         Print.Enabled = False
@@ -460,9 +457,9 @@ Partial Public Class Form1
             End If
         End If
         Dim oDInf As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(backupPath)
-        ' Reading the ACL raises UnauthorizedAccessException for a folder the process cannot open,
-        ' before BupDir is stored, so that folder is never saved to the settings.
-        Dim ds As System.Security.AccessControl.DirectorySecurity = oDInf.GetAccessControl()
+        ' Listing the folder raises UnauthorizedAccessException for a folder the process cannot
+        ' open, before BupDir is stored, so that folder is never saved to the settings.
+        Dim ds As System.IO.FileSystemInfo() = oDInf.GetFileSystemInfos()
         My.Settings.BupDir = backupPath
 
         bkFlName = backupPath & bkFlName

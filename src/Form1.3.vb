@@ -661,14 +661,13 @@ Partial Public Class Form1
 
 
     Private Sub Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Print.Click
-        ' SelectedIndex -1 means no count is chosen. Otherwise cntPrt is set to 1, so the first
-        ' "P1,0" reply brings it to 0 and ends printing.
+        ' SelectedIndex -1 means no count is chosen. Otherwise each "P1,0" reply counts one sheet
+        ' off cntPrt and asks for the next while any are left, so the chosen count is printed.
         ControlTable.cntPrt = CShort(PrintSheetCnt.SelectedIndex)
         If ControlTable.cntPrt = -1 Then
             ErrDisp(10)
         Else
             ControlTable.printMode = True
-            ControlTable.cntPrt = 1
             SendCmd(cmdPTreq, True)
         End If
     End Sub

@@ -183,7 +183,7 @@ Partial Public Class Form1
         nDat(4) = New Integer() {1, 3, 4, 5, 6, 7, 8, 10, 11, 12, 14, 16, 17, 26}
         nDat(5) = New Integer() {1, 2, 3, 4, 5, 6, 7, 9, 10, 11, 13, 15, 16, 22}
         nDat(6) = New Integer() {1, 2, 3, 4, 5, 6, 7, 9, 10, 11, 13, 15, 16, 23}
-        nDat(7) = New Integer() {1, 2, 3, 4, 5, 6, 7, 9, 10, 11, 13, 15, 16, 22}
+        nDat(7) = New Integer() {1, 2, 3, 4, 5, 6, 7, 9, 10, 11, 13, 15, 16, 23}
 
         For i = fromIdx To csvRec.Count - 1
             Dim val(12) As String
@@ -338,7 +338,7 @@ Partial Public Class Form1
         strFile = strBupDir & strFile
         Debug.Print("Backup File : " & strFile)
         If My.Computer.FileSystem.FileExists(strFile) Then
-            strFile = strBupDir & My.Computer.FileSystem.GetTempFileName
+            strFile = strBupDir & System.IO.Path.GetFileName(My.Computer.FileSystem.GetTempFileName)
             Debug.Print("File exists <- " & strFile)
 
         End If

@@ -872,7 +872,7 @@ Partial Public Class Form1
                 Label23.Visible = False      ' Rank
                 isOrgAge.Visible = False
                 Label36.Visible = False      ' Org.Age
-                Pnl_980.Visible = False
+                Pnl_980.Visible = True
                 Label48.Visible = True      ' Goal of Fat
                 isGoalFat.Visible = True
                 Label1.Visible = True       ' Body Face Ratio
@@ -1030,8 +1030,10 @@ Partial Public Class Form1
                 FrontTrunkLabel.Text = ""
                 RearTrunkLabel.Text = ""
                 MidTrunkLabel.Text = ""
-            Case 2, 3, 7
+            Case 2, 3
                 isOrgAge.Text = ""
+            Case 7
+                isOverWt.Text = ""
         End Select
 
         ' Left Part
