@@ -39,7 +39,13 @@ Friend Module App
                    End Function)
     End Function
 
+    ''' <summary>Closes the main form, and first any window a failed test left open.</summary>
     Sub Close(f As Global.QuaveLor.Form1)
+        Run(Sub()
+                For Each other As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                    If other IsNot f Then other.Close()
+                Next
+            End Sub)
         Run(Sub()
                 f.ControlTable.fModify = False
                 f.Close()

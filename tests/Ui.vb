@@ -67,6 +67,15 @@ Friend Module Ui
         Return found
     End Function
 
+    Function All(root As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each c As Control In root.Controls
+            found.Add(c)
+            found.AddRange(All(c))
+        Next
+        Return found
+    End Function
+
     ''' <summary>
     ''' Waits for a modal dialog and answers it as a person would: types fileName into a file
     ''' dialog's name box if given, then presses the button for result. Returns the message a
@@ -79,10 +88,10 @@ Friend Module Ui
                        Dim message = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                        If message IsNot Nothing Then shown = CStr(message.GetValue(d))
                        Dim names As String() = If(result = DialogResult.OK, {"OK", "Open", "Save"}, {result.ToString()})
-                       For Each c As Control In d.Controls
+                       For Each c As Control In All(d)
                            If fileName IsNot Nothing AndAlso c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = fileName
                        Next
-                       For Each c As Control In d.Controls
+                       For Each c As Control In All(d)
                            Dim b = TryCast(c, Button)
                            If b IsNot Nothing AndAlso (b.DialogResult = result OrElse Array.IndexOf(names, b.Text.Replace("&", "")) >= 0) Then
                                b.PerformClick()

@@ -8,7 +8,7 @@ dotnet build tests/QuaveLor.Tests.vbproj -nologo -v quiet
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 home=$(mktemp -d)
 log="$home/xunit.log"
-run=(env HOME="$home" MONO_IOMAP=all mono "$runner" tests/bin/Debug/net48/QuaveLor.Tests.dll -noappdomain -parallel none)
+run=(env HOME="$home" MONO_IOMAP=all mono --debug "$runner" tests/bin/Debug/net48/QuaveLor.Tests.dll -noappdomain -parallel none)
 if [ -z "${DISPLAY:-}" ]; then run=(xvfb-run -a -s "-screen 0 1280x1024x24" "${run[@]}"); fi
 "${run[@]}" 2>&1 | tee "$log" || true
 summary=$(grep 'Total:' "$log" | tail -1 || true)
