@@ -471,6 +471,8 @@ Partial Public Class Form1
             Debug.Print("File exists <- " & bkFlName)
         End If
 
+        ' A new backup file starts with its header, as after procSelectScale.
+        ControlTable.TflOut = False
         ControlTable.TflNam = bkFlName
     End Sub
 

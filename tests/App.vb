@@ -10,8 +10,8 @@ Imports Xunit
 ''' </summary>
 Friend Module App
     Public ReadOnly Settings As Global.QuaveLor.My.MySettings = Global.QuaveLor.My.MySettings.Default
-    Public ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "qv-tests-" & Process.GetCurrentProcess().Id)
-    Public ReadOnly Backup As String = Path.Combine(Work, "backup") & "/"
+    Public ReadOnly Work As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "qv-tests-" & Process.GetCurrentProcess().Id)
+    Public ReadOnly Backup As String = Path.Combine(Work, "saved") & "/"
 
     ''' <summary>Saves the settings a start restores; the folder for backups exists already.</summary>
     Sub Save(model As Short, mode As Short, Optional port As String = "/nonexistent", Optional list As Boolean = True)
@@ -50,6 +50,20 @@ Friend Module App
                 f.ControlTable.fModify = False
                 f.Close()
             End Sub)
+    End Sub
+
+    ''' <summary>A fresh copy of a file under tests/data, saved by the program itself.</summary>
+    Function Data(name As String) As String
+        Dim copy As String = Path.Combine(Work, Guid.NewGuid().ToString("N") & "-" & name)
+        File.Copy(Path.Combine(Path.GetDirectoryName(GetType(App).Assembly.Location), "data", name), copy)
+        Return copy
+    End Function
+
+    ''' <summary>ファイル > 開く, choosing file in the dialog.</summary>
+    Sub Open(f As Global.QuaveLor.Form1, file As String)
+        Dim r = Begin(Sub() f.開くOToolStripMenuItem1.PerformClick())
+        Answer(Windows.Forms.DialogResult.OK, file)
+        [End](r)
     End Sub
 
     ''' <summary>Raises a control's Click as a mouse click on it would.</summary>

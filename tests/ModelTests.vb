@@ -71,4 +71,23 @@ Public Class ModelTests
             Close(f)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ModelChangeIsRefusedWhileRecordsAreLoaded()
+        Dim f = Start(2, 1)
+        Try
+            Open(f, Data("DC-320.csv"))
+            WaitUntil(Function() Not f.機種選択ToolStripMenuItem.Enabled)
+            Process.Start("xdotool", "keydown ctrl+shift").WaitForExit()
+            Try
+                Threading.Thread.Sleep(300)
+                Click(f.Scale_Name)
+            Finally
+                Process.Start("xdotool", "keyup ctrl+shift").WaitForExit()
+            End Try
+            Run(Sub() Assert.Equal(1, Application.OpenForms.Count))
+        Finally
+            Close(f)
+        End Try
+    End Sub
 End Class

@@ -78,7 +78,7 @@ Friend Module Ui
 
     ''' <summary>
     ''' Waits for a modal dialog and answers it as a person would: types fileName into a file
-    ''' dialog's name box if given, then presses the button for result. Returns the message a
+    ''' dialog's name box if given, then presses the button for result, found by its text. Returns the message a
     ''' message box showed, or the dialog's title.
     ''' </summary>
     Function Answer(result As DialogResult, Optional fileName As String = Nothing) As String
@@ -93,7 +93,7 @@ Friend Module Ui
                        Next
                        For Each c As Control In All(d)
                            Dim b = TryCast(c, Button)
-                           If b IsNot Nothing AndAlso (b.DialogResult = result OrElse Array.IndexOf(names, b.Text.Replace("&", "")) >= 0) Then
+                           If b IsNot Nothing AndAlso b.Visible AndAlso Array.IndexOf(names, b.Text.Replace("&", "")) >= 0 Then
                                b.PerformClick()
                                Return shown
                            End If
