@@ -42,4 +42,20 @@ Public Class BrowseTests
             Close(f)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub DC270RecordShowsBasalMetabolismInTheLastColumn()
+        Dim f = Start(7, 1)
+        Try
+            Open(f, Data("DC-270.csv"))
+            Assert.Equal("1450", MeasureTests.Row(f, 0)(12))
+            Run(Sub()
+                    Assert.Equal("1450", f.isMetabo.Text)
+                    Assert.Equal("8", f.isKyaku.Text)
+                    Assert.Equal("1.5", f.isOverWt.Text)
+                End Sub)
+        Finally
+            Close(f)
+        End Try
+    End Sub
 End Class

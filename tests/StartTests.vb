@@ -55,4 +55,21 @@ Public Class StartTests
             Close(f)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TakenBackupNameGivesAnotherInTheSameFolder()
+        Save(2, 1)
+        Dim now As Date = Date.Now
+        For second As Integer = 0 To 5
+            File.WriteAllText(Backup & now.AddSeconds(second).ToString("yyyyMMddHHmmss") & "DC-320.csv", "")
+        Next
+        Dim f = Show()
+        Try
+            Dim name As String = Run(Function() f.ControlTable.TflNam)
+            Assert.Equal(Backup.TrimEnd("/"c), Path.GetDirectoryName(name))
+            Assert.False(name.EndsWith("DC-320.csv"))
+        Finally
+            Close(f)
+        End Try
+    End Sub
 End Class
