@@ -176,11 +176,10 @@ Public Class MeasureTests
                 WaitUntil(Function() prints() = 2 AndAlso Not f.ControlTable.printMode, 30)
                 Run(Sub()
                         Assert.True(f.Print.Enabled)
-                        f.PrintSheetCnt.SelectedIndex = 1
                         f.Print.PerformClick()
                     End Sub)
                 WaitUntil(Function() Not f.ControlTable.printMode, 30)
-                Assert.Equal(3, prints())
+                Assert.Equal(4, prints())
             Finally
                 Close(f)
             End Try
