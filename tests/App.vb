@@ -66,9 +66,24 @@ Friend Module App
         [End](r)
     End Sub
 
-    ''' <summary>Raises a control's Click as a mouse click on it would.</summary>
+    ''' <summary>Raises a control's Click as a mouse click on it would; on the UI thread.</summary>
+    Sub ClickNow(c As Windows.Forms.Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Sub Click(c As Windows.Forms.Control)
-        Run(Sub() c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
+        Run(Sub() ClickNow(c))
+    End Sub
+
+    ''' <summary>Holds keys down (xdotool names, "ctrl+shift") while action runs, as for a modified click.</summary>
+    Sub Holding(keys As String, action As Action)
+        Process.Start("xdotool", "keydown " & keys).WaitForExit()
+        Try
+            Thread.Sleep(300)
+            action()
+        Finally
+            Process.Start("xdotool", "keyup " & keys).WaitForExit()
+        End Try
     End Sub
 End Module
 

@@ -35,21 +35,14 @@ Public Class InputAidTests
     Public Sub ShiftClickOnTheIdLabelResetsTheInputsAndClearEmptiesTheDetails()
         Dim f = Start(7, 1, list:=False)
         Try
-            Dim fill = Sub()
-                           f.Length.Value = 150
-                           f.Age.Value = 50
-                           f.selSex.SelectedIndex = 0
-                       End Sub
-            Run(fill)
+            Run(Sub()
+                    f.Length.Value = 150
+                    f.Age.Value = 50
+                    f.selSex.SelectedIndex = 0
+                End Sub)
             Click(f.Label2)
             Run(Sub() Assert.Equal(150D, f.Length.Value))
-            Process.Start("xdotool", "keydown shift").WaitForExit()
-            Try
-                Threading.Thread.Sleep(300)
-                Click(f.Label2)
-            Finally
-                Process.Start("xdotool", "keyup shift").WaitForExit()
-            End Try
+            Holding("shift", Sub() Click(f.Label2))
             Run(Sub()
                     Assert.Equal(170D, f.Length.Value)
                     Assert.Equal(30D, f.Age.Value)

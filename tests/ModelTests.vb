@@ -58,11 +58,12 @@ Public Class ModelTests
         Try
             Click(f.Scale_Name)
             Run(Sub() Assert.Equal(1, Application.OpenForms.Count))
-            Process.Start("xdotool", "keydown ctrl+shift").WaitForExit()
-            Threading.Thread.Sleep(300)
-            Dim r = Begin(Sub() f.Scale_Name.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Scale_Name, {EventArgs.Empty}))
-            Dim d = CType(Dialog(), Global.QuaveLor.Dialog2)
-            Process.Start("xdotool", "keyup ctrl+shift").WaitForExit()
+            Dim r As IAsyncResult = Nothing
+            Dim d As Global.QuaveLor.Dialog2 = Nothing
+            Holding("ctrl+shift", Sub()
+                                      r = Begin(Sub() ClickNow(f.Scale_Name))
+                                      d = CType(Dialog(), Global.QuaveLor.Dialog2)
+                                  End Sub)
             Run(Sub() d.opt5.Checked = True)
             Answer(DialogResult.OK)
             [End](r)
@@ -78,13 +79,7 @@ Public Class ModelTests
         Try
             Open(f, Data("DC-320.csv"))
             WaitUntil(Function() Not f.機種選択ToolStripMenuItem.Enabled)
-            Process.Start("xdotool", "keydown ctrl+shift").WaitForExit()
-            Try
-                Threading.Thread.Sleep(300)
-                Click(f.Scale_Name)
-            Finally
-                Process.Start("xdotool", "keyup ctrl+shift").WaitForExit()
-            End Try
+            Holding("ctrl+shift", Sub() Click(f.Scale_Name))
             Run(Sub() Assert.Equal(1, Application.OpenForms.Count))
         Finally
             Close(f)
