@@ -40,7 +40,10 @@ Partial Public Class Form1
             '斷產後幾天
             If (mode = "3") Then
                 ' Counting starts 280 days (40 weeks) before the expected delivery date, so a
-                ' dtNow 200 days after that start gives 28 weeks 4 days.
+                ' dtNow 200 days after that start gives 28 weeks 4 days. The date has no year:
+                ' it is the first such day on or after dtNow.
+                dtBirth = DateSerial(Year(CDate(dtTo)), dtBirth.Month, dtBirth.Day)
+                If dtBirth < CDate(dtTo) Then dtBirth = dtBirth.AddYears(1)
                 dtString = DateAdd(DateInterval.Day, -280, dtBirth)
                 days = DateDiff(DateInterval.Day, CDate(dtString), CDate(dtTo))
                 '斷孕期(生產當日)

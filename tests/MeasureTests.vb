@@ -113,7 +113,7 @@ Public Class MeasureTests
     Public Sub MaternityMeasurementShowsTheWeekAndDay()
         Using scale As New StandIn("MC-190")
             Dim f = Start(1, 2, scale.Port, list:=False)
-            Dim due As Date = New Date(Date.Today.Year, 12, 31)
+            Dim due As Date = Date.Today.AddDays(100)
             Try
                 Connected(f)
                 Run(Sub()
@@ -132,10 +132,12 @@ Public Class MeasureTests
                         Assert.Equal("測定結果詳細 (" & (days \ 7) & "週 " & (days Mod 7) & "日)", f.GB_DT_B.Text)
                         Assert.Equal("62.4", f.m_Weit.Text)
                         Assert.Equal("7.4", f.m_AdWet.Text)
+                        Assert.Equal(1, f.selSex.SelectedIndex)
                         Assert.Equal(55D, f.Bf_Mater.Value)
                         Assert.Equal(2500D, f.Emb_Weit.Value)
                     End Sub)
-                Assert.Contains("D61231", scale.Received())
+                Assert.Equal("女", Row(f, 0)(3))
+                Assert.Contains("D6" & due.ToString("MMdd"), scale.Received())
             Finally
                 Close(f)
             End Try
