@@ -465,9 +465,11 @@ Partial Public Class Form1
         bkFlName = backupPath & bkFlName
         Debug.Print("Backup File : " & bkFlName)
         If My.Computer.FileSystem.FileExists(bkFlName) Then
-            ' GetTempFileName creates an empty file in the temp folder. Only its name is reused
-            ' here, and that name is not checked again against the backup folder.
-            bkFlName = backupPath & System.IO.Path.GetFileName(My.Computer.FileSystem.GetTempFileName)
+            ' GetTempFileName creates an empty file in the temp folder, which is deleted. Only its
+            ' name is reused here, and that name is not checked again against the backup folder.
+            Dim tmpFile As String = My.Computer.FileSystem.GetTempFileName
+            My.Computer.FileSystem.DeleteFile(tmpFile)
+            bkFlName = backupPath & System.IO.Path.GetFileName(tmpFile)
             Debug.Print("File exists <- " & bkFlName)
         End If
 
@@ -526,7 +528,6 @@ Partial Public Class Form1
         Dim result As System.Windows.Forms.DialogResult
         Dim shft, ctrl As Boolean
 
-        sStr = New Dialog2
         If sysActChk() Then Return
         ctrl = My.Computer.Keyboard.CtrlKeyDown
         shft = My.Computer.Keyboard.ShiftKeyDown
@@ -536,7 +537,9 @@ Partial Public Class Form1
         Else
             Return
         End If
+        sStr = New Dialog2
         result = sStr.ShowDialog()
+        sStr.Dispose()
         If result = System.Windows.Forms.DialogResult.OK Then
             ' Re-applies whatever scale ControlTable.tScale holds once the dialog returns OK.
             procSelectScale(ControlTable.tScale)

@@ -50,6 +50,7 @@ Partial Public Class Form1
         Dim fnRet As DialogResult
         Dim fDlag As New Dialog1()
         fnRet = fDlag.ShowDialog()
+        fDlag.Dispose()
         If fnRet = DialogResult.OK Then
             checkConnect()
         End If
@@ -59,6 +60,7 @@ Partial Public Class Form1
         Dim fnRet As DialogResult
         Dim fDlag As New Dialog2()
         fnRet = fDlag.ShowDialog()
+        fDlag.Dispose()
         ' On OK, the model in ControlTable.tScale is applied.
         If fnRet = Windows.Forms.DialogResult.OK Then
             procSelectScale(Me.ControlTable.tScale)
@@ -523,14 +525,15 @@ Partial Public Class Form1
 
 
                     If ControlTable.tScale = 5 Or ControlTable.tScale = 6 Or ControlTable.tScale = 7 Then
-
+                        ' The end of the last measurement left its "S1" here; only a new reply counts.
+                        bkrData = ""
                         Call SendCmd(cmdSTQ, True)
 
-
+                        Dim cntWait As Integer = 0
                         ' This loop blocks the UI thread and polls bkrData every 100 ms, so
-                        ' Timer1_Tick does not run meanwhile. It ends only on EndBlockCommand (no
-                        ' measurement, Return) or on "S1"/"S2" plus CR. Any other reply sends
-                        ' cmdSTQ again, with no limit on retries.
+                        ' Timer1_Tick does not run meanwhile. It ends on EndBlockCommand or on 3 s
+                        ' with no reply (no measurement, Return), or on "S1"/"S2" plus CR. Any
+                        ' other reply sends cmdSTQ again, with no limit on retries.
                         Do
                             System.Threading.Thread.Sleep(100)
                             If bkrData = EndBlockCommand Then
@@ -553,9 +556,16 @@ Partial Public Class Form1
                                     ' command.
                                     ControlTable.fDR = False
                                     Exit Do
+                                ElseIf bkrData = "" Then
+                                    cntWait += 1
+                                    If cntWait = 30 Then
+                                        ErrDisp(4)
+                                        Return
+                                    End If
                                 Else
                                     Debug.Print("Response = {0}", bkrData)
                                     bkrData = ""
+                                    cntWait = 0
                                     Call SendCmd(cmdSTQ, True)
                                 End If
                             End If
@@ -761,11 +771,15 @@ Partial Public Class Form1
         Dim sMsg As String
         Dim sChk As String
         ' The count is taken once at start. Each pass sends only while autoMode is 1. A successful
-        ' send sets it to 2, and Timer1_Tick sets it back to 1 once the matching reply arrives. So
-        ' one queued command is in flight at a time, with SLEEPTIME between passes.
+        ' send sets it to 2, and Timer1_Tick sets it back to 1 once the matching reply arrives; the
+        ' next pass waits for that, or for a stop. So one queued command is in flight at a time,
+        ' with SLEEPTIME between passes.
         Dim cnt As Integer = SendQueue0.Count - 1
 
         For i = 0 To cnt
+            Do While Me.ControlTable.autoMode = 2 And Not Me.bgWorker1.CancellationPending
+                System.Threading.Thread.Sleep(100)
+            Loop
             If Me.ControlTable.autoMode = 1 Then
                 ' SendQueue0, SendQueue1 and SendQueue2 hold the command, the log text and the
                 ' expected reply. They are dequeued together and must always be the same length.
@@ -867,7 +881,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Input is discarded and recieveText is cleared first, so only a reply arriving within the 1 s
-    ''' wait counts. The reply must be exactly "@" plus CR LF.
+    ''' wait counts. The reply must be exactly "@" plus CR LF, which ReadLine gives without the LF.
     ''' </summary>
     Private Function serialPort1_Check() As Boolean
         Try
@@ -881,7 +895,7 @@ Partial Public Class Form1
                              MessageBoxIcon.Exclamation)
             Return False
         End Try
-        If recieveText = "@" & vbCrLf Then
+        If recieveText = "@" & vbCr Then
             Return True
         Else
             Return False

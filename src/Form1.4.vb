@@ -111,7 +111,7 @@ Partial Public Class Form1
                 Mes_Start.Enabled = True
                 Mes_Start.Focus()
             Case 1 'PCモード
-                通常モードToolStripMenuItem.Checked = False
+                通常モードToolStripMenuItem1.Checked = False
                 PCToolStripMenuItem.Checked = True
                 PCMaternityMenuItem.Checked = False
                 PCLengthMode.Checked = False
@@ -122,7 +122,7 @@ Partial Public Class Form1
                 ForceSendCmd("M1")
                 ID_No.Focus()
             Case 2 'Maternity
-                通常モードToolStripMenuItem.Checked = False
+                通常モードToolStripMenuItem1.Checked = False
                 PCToolStripMenuItem.Checked = False
                 PCMaternityMenuItem.Checked = True
                 PCLengthMode.Checked = False
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 ForceSendCmd(cmdMTmd)
                 ID_No.Focus()
             Case 3 'PC身長無し
-                通常モードToolStripMenuItem.Checked = False
+                通常モードToolStripMenuItem1.Checked = False
                 PCToolStripMenuItem.Checked = False
                 PCMaternityMenuItem.Checked = False
                 PCLengthMode.Checked = True
@@ -409,10 +409,10 @@ Partial Public Class Form1
           "体重計のマイナスオーバーロード"}
 
         ' The hex digit after "E" picks the message. For example "E7" gives 7 and "EA" gives 10.
-        ' Esta2 is used only when tScale is 4.
+        ' Esta2 is used only when tScale is 4, for the codes it holds; EA and EB take Esta1's text.
         Dim xe As Integer = Convert.ToInt32(emsg.Substring(1), 16)
         tsErrorMsg.Visible = True
-        If ControlTable.tScale = 4 Then
+        If ControlTable.tScale = 4 And xe < Esta2.Length Then
             tsErrorMsg.Text = Esta2(xe)
         Else
             tsErrorMsg.Text = Esta1(xe)

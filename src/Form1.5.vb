@@ -258,16 +258,15 @@ Partial Public Class Form1
                 datbit = cmd & ",hE," & datbit
 
             Case cmdTIME
-                ' In a custom format ":" is the current culture's time separator.
-                datbit = Date.Now.ToString("HH:mm:ss")  ' v1.23
+                ' The invariant culture keeps ":" as the separator on every system.
+                datbit = Date.Now.ToString("HH:mm:ss", Globalization.CultureInfo.InvariantCulture)  ' v1.23
                 datbit = """" & datbit & """"
                 sndcmd = cmd & datbit
                 datbit = "@" & vbCr & vbLf
 
             Case cmdDATE
-                ' "/" is the current culture's date separator, so it may not be a slash on every
-                ' system.
-                datbit = Date.Now.ToString("yy/MM/dd")  ' v1.23
+                ' The invariant culture keeps "/" as the separator on every system.
+                datbit = Date.Now.ToString("yy/MM/dd", Globalization.CultureInfo.InvariantCulture)  ' v1.23
                 datbit = """" & datbit & """"
                 sndcmd = cmd & datbit
                 datbit = "@" & vbCr & vbLf

@@ -117,10 +117,9 @@ Partial Public Class Form1
                 Try
 
                     isGoalFat.Text = csvRec(id)(nDat(i)(12))
-                    ' A goal-fat value of 0 is shown blank. A non-numeric value makes this
-                    ' comparison throw, which blanks the segmental labels while isGoalFat keeps
-                    ' its text.
-                    If csvRec(id)(nDat(i)(12)) = 0 Then
+                    ' A goal-fat value of 0 is shown blank. Val reads an empty or non-numeric
+                    ' value as 0, so it is blank too and the labels below are still filled.
+                    If Val(csvRec(id)(nDat(i)(12))) = 0 Then
                         isGoalFat.Text = ""
                     End If
                     isAthIdx.Text = csvRec(id)(nDat(i)(13))
@@ -261,7 +260,8 @@ Partial Public Class Form1
 #Region "シリアル受信処理"
     ''' <summary>
     ''' Parses the whole file before anything is added, so a malformed line makes ReadFields throw
-    ''' and csvRec is left unchanged. stPos skips leading lines such as a header.
+    ''' and csvRec is left unchanged; the file is closed either way. stPos skips leading lines such
+    ''' as a header.
     ''' </summary>
     Private Sub csvRead(ByVal csvFileName As String, ByRef csvRec As ArrayList, ByVal stPos As Integer)
         Dim all As New ArrayList
@@ -277,12 +277,14 @@ Partial Public Class Form1
         tempFields.TrimWhiteSpace = True
 
 
-        While Not tempFields.EndOfData
-            rec = tempFields.ReadFields()
-            all.Add(rec)
-        End While
-
-        tempFields.Close()
+        Try
+            While Not tempFields.EndOfData
+                rec = tempFields.ReadFields()
+                all.Add(rec)
+            End While
+        Finally
+            tempFields.Close()
+        End Try
 
         For idx = stPos To all.Count - 1
             csvRec.Add(all(idx))
@@ -338,7 +340,9 @@ Partial Public Class Form1
         strFile = strBupDir & strFile
         Debug.Print("Backup File : " & strFile)
         If My.Computer.FileSystem.FileExists(strFile) Then
-            strFile = strBupDir & System.IO.Path.GetFileName(My.Computer.FileSystem.GetTempFileName)
+            Dim tmpFile As String = My.Computer.FileSystem.GetTempFileName
+            My.Computer.FileSystem.DeleteFile(tmpFile)
+            strFile = strBupDir & System.IO.Path.GetFileName(tmpFile)
             Debug.Print("File exists <- " & strFile)
 
         End If
@@ -384,7 +388,7 @@ Partial Public Class Form1
             msg = "現在接続機種設定されている「" & tSclName(ControlTable.tScale) & "」ではなく、[" & scName & "]と接続しているため、データを取り込めません。"
 
             MessageBox.Show(msg, "接続機種エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
-
+            My.Computer.FileSystem.DeleteFile(tmpFile)
             Return False
 
         End If

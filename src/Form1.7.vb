@@ -97,9 +97,8 @@ Partial Public Class Form1
                 Next
             Next
             ' wrData is created once before the row loop. A field found in an earlier row stays
-            ' unless a later row carries the same tag, and every entry added here refers to that
-            ' one array.
-            csvRec.Add(wrData)
+            ' unless a later row carries the same tag; each row adds a copy of wrData as it stands.
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub
@@ -149,7 +148,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub
@@ -210,7 +209,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub
@@ -257,7 +256,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub
@@ -305,7 +304,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub
@@ -355,7 +354,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
     End Sub
 
@@ -402,7 +401,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            csvRec.Add(wrData)
+            csvRec.Add(wrData.Clone())
         Next
 
     End Sub

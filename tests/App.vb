@@ -100,12 +100,12 @@ Friend Class StandIn
     Private socat, scale As Process
     Private ReadOnly output As New List(Of String)
 
-    Sub New(model As String, Optional weight As String = "62.4", Optional fat As String = "21.5", Optional start As Boolean = True)
+    Sub New(model As String, Optional weight As String = "62.4", Optional fat As String = "21.5", Optional start As Boolean = True, Optional delay As Integer = 0)
         Dim dir As String = Path.Combine(Work, Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Port = Path.Combine(dir, "pc")
         far = Path.Combine(dir, "scale")
-        args = String.Join(" ", far, model, weight, fat)
+        args = String.Join(" ", far, model, weight, fat, delay)
         If start Then Me.Start()
     End Sub
 
@@ -150,6 +150,20 @@ Friend Class StandIn
     Sub Press()
         scale.StandardInput.WriteLine()
         scale.StandardInput.Flush()
+    End Sub
+
+    ''' <summary>A line the scale sends of its own, such as an error code.</summary>
+    Sub Says(text As String)
+        Dim data As Byte() = System.Text.Encoding.ASCII.GetBytes(text & vbCrLf)
+        Using port As New FileStream(far, FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+            port.Write(data, 0, data.Length)
+        End Using
+    End Sub
+
+    ''' <summary>The scale stops answering; the line stays.</summary>
+    Sub Silence()
+        scale.Kill()
+        scale.WaitForExit()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

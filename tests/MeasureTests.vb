@@ -71,14 +71,16 @@ Public Class MeasureTests
     End Sub
 
     ' One model of each kind of exchange: short replies (MC-780), comma replies with Z2/F2 and a
-    ' printer (DC-320), waist (DC-250) and the S? query with no reply to G0 (DC-217).
+    ' printer (DC-320), waist (DC-250) and the S? query with no reply to G0 (DC-217), and a scale
+    ' that takes longer than the program's pause between commands to answer each (DC-270).
     <Theory>
     <InlineData(2S, "DC-320", "DC320_FHead")>
     <InlineData(4S, "MC-780", "MC980_FHead")>
     <InlineData(3S, "DC-250", "DC250_FHead")>
     <InlineData(5S, "DC-217", "DC217_FHead")>
-    Public Sub PcModeMeasurementAddsARowTheDetailsAndABackupLine(model As Short, name As String, header As String)
-        Using scale As New StandIn(name)
+    <InlineData(7S, "DC-270", "DC270_FHead", 800)>
+    Public Sub PcModeMeasurementAddsARowTheDetailsAndABackupLine(model As Short, name As String, header As String, Optional delay As Integer = 0)
+        Using scale As New StandIn(name, delay:=delay)
             Dim f = Start(model, 1, scale.Port)
             Try
                 Connected(f)
@@ -102,7 +104,7 @@ Public Class MeasureTests
                 Assert.StartsWith(name & ",", lines(1))
                 Assert.Contains(",61.4,21.5,", lines(1))
                 If model = 3S Then Assert.Contains(",85.0,", lines(1))
-                If model = 5S Then Assert.Contains("S?", scale.Received())
+                If model >= 5S Then Assert.Equal(1, scale.Received().Where(Function(c) c = "S?").Count())
             Finally
                 Close(f)
             End Try
@@ -224,6 +226,47 @@ Public Class MeasureTests
                 WaitUntil(Function() f.Mes_Start.Enabled AndAlso Not f.Mes_Stop.Enabled)
                 scale.WaitFor(Function(l) l = "<- q")
                 Run(Sub() Assert.Equal(0, f.DtListView.RowCount))
+            Finally
+                Close(f)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MC980ErrorCodesEAAndEBShowTheirMessage()
+        Using scale As New StandIn("MC-780")
+            Dim f = Start(4, 0, scale.Port)
+            Try
+                Connected(f)
+                Run(Sub() f.Mes_Start.PerformClick())
+                scale.Says("EB")
+                WaitUntil(Function() f.tsErrorMsg.Visible)
+                Run(Sub() Assert.Equal("エラー復帰待ち", f.tsErrorMsg.Text))
+                scale.Says("EA")
+                WaitUntil(Function() f.Mes_Start.Enabled)
+                Run(Sub() Assert.Equal("設定コマンドに指定されたパラメータフォーマットの異常", f.tsErrorMsg.Text))
+            Finally
+                Close(f)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScaleThatDoesNotAnswerTheStatusQueryStartsNoMeasurement()
+        Using scale As New StandIn("DC-217")
+            Dim f = Start(5, 1, scale.Port)
+            Try
+                Connected(f)
+                StartMeasuring(f)
+                WaitForResult(f, 1)
+                scale.Silence()
+                Dim r = Begin(Sub() StartMeasuring(f))
+                Assert.Equal("体重計から応答がありません。", Answer(DialogResult.OK))
+                [End](r)
+                Run(Sub()
+                        Assert.True(f.Mes_Start.Enabled)
+                        Assert.False(f.Mes_Stop.Enabled)
+                    End Sub)
             Finally
                 Close(f)
             End Try

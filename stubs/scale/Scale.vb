@@ -3,9 +3,10 @@
 ' checks it, and measures with the weight and body-fat % given on its command line as its sensor
 ' readings; height, age, sex and the rest are what the program sent.
 '
-'   mono Scale.exe DEVICE MODEL WEIGHT FAT
+'   mono Scale.exe DEVICE MODEL WEIGHT FAT [DELAY]
 '     DEVICE  the end of the pair that the program does not open
 '     MODEL   MC-180, MC-190, DC-320, DC-250, MC-780, MC-980, DC-217, DC-430 or DC-270
+'     DELAY   milliseconds the scale takes before each answer, as a slow scale does (none unless given)
 '
 ' G or G0 starts a measurement. In 通常モード (after M0) each line typed on its standard input
 ' starts one, and the result is sent by itself. A weight over the 270 kg capacity gives E1.
@@ -22,6 +23,7 @@ Module Scale
 
     Dim model As String
     Dim weight, fat As Decimal
+    Dim delay As Integer
     ' Reading and writing take a stream each: one shared stream writes back what it has read.
     Dim portIn, portOut As FileStream
     ReadOnly portLock As New Object
@@ -32,13 +34,14 @@ Module Scale
     ReadOnly f2Answered As New ManualResetEvent(False)
 
     Sub Main(args As String())
-        If args.Length <> 4 Then
-            Console.Error.WriteLine("usage: mono Scale.exe DEVICE MODEL WEIGHT FAT")
+        If args.Length <> 4 AndAlso args.Length <> 5 Then
+            Console.Error.WriteLine("usage: mono Scale.exe DEVICE MODEL WEIGHT FAT [DELAY]")
             Environment.Exit(2)
         End If
         model = args(1)
         weight = Decimal.Parse(args(2), Inv)
         fat = Decimal.Parse(args(3), Inv)
+        If args.Length = 5 Then delay = Integer.Parse(args(4), Inv)
         portIn = New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
         portOut = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         Console.WriteLine("{0} ready on {1}: {2} kg, {3} %", model, args(0), weight, fat)
@@ -76,6 +79,7 @@ Module Scale
     Sub Answer(line As String)
         Console.WriteLine("<- " & line)
         If line = "" Then Return
+        Thread.Sleep(delay)
         Dim code As String = Left(line, 2)
         If line = "q" OrElse line = "Q" OrElse code = "Z2" OrElse code = "H0" OrElse code = "H1" Then
             Send("@")
