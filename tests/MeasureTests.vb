@@ -84,6 +84,8 @@ Public Class MeasureTests
             Dim f = Start(model, 1, scale.Port)
             Try
                 Connected(f)
+                ' A start sends M1 twice; a slow scale still owes the second answer here.
+                Threading.Thread.Sleep(2 * delay)
                 StartMeasuring(f)
                 Run(Sub() Assert.Equal("測定準備中", f.Com_Status.Text))
                 WaitForResult(f, 1)
