@@ -326,7 +326,7 @@ Partial Public Class Form1
 #Region "設定データ消去"
 
     Private Sub EntInit()
-        Length.Value = 170
+        Length.Value = LENGTH_VALUE
         ' The selection is cleared first. Maternity mode then forces female and locks the choice.
         selSex.SelectedIndex = -1
         If ControlTable.Mode = 2 Then
@@ -335,12 +335,12 @@ Partial Public Class Form1
         Else
             selSex.Enabled = True
         End If
-        Age.Value = 30
+        Age.Value = AGE_VALUE
         Body_type.SelectedIndex = -1
         Birthday.Value = DateTime.Now
-        Bf_Mater.Value = 45
-        Emb_Weit.Value = 0
-        West.Value = 85
+        Bf_Mater.Value = BF_MATER_VALUE
+        Emb_Weit.Value = EMB_WEIT_VALUE
+        West.Value = WEST_VALUE
         PrintSheetCnt.SelectedIndex = 0
     End Sub
 
@@ -359,14 +359,14 @@ Partial Public Class Form1
         ' to 170, and type 3 also resets waist to 85.
         If psw Then EntInit()
         If ControlTable.tScale = 3 Then
-            Length.Value = 170
-            West.Value = 85
+            Length.Value = LENGTH_VALUE
+            West.Value = WEST_VALUE
         End If
         If ControlTable.tScale = 5 Then
-            Length.Value = 170
+            Length.Value = LENGTH_VALUE
         End If
         If ControlTable.tScale = 7 Then
-            Length.Value = 170
+            Length.Value = LENGTH_VALUE
         End If
         ' In mode 3 height is disabled, so focus goes to the sex choice instead.
         If ControlTable.Mode = 3 Then

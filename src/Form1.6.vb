@@ -16,20 +16,20 @@ Partial Public Class Form1
         Dim i As Integer = ControlTable.tScale
         Dim nDat(8)() As Integer
         nDat(0) = New Integer() {8, 10, 11, 12, 14, 17, 21, 20, 23, 16, 25, 24, 33, 34, 36, 39, 40, 42, _
-                                 BF_MATER_VALUE, 46, 48, 51, 52, 54, 57, 58, 60}
+                                 45, 46, 48, 51, 52, 54, 57, 58, 60}
         nDat(1) = New Integer() {8, 10, 11, 12, 14, 17, 21, 20, 23, 16, 25, 24, 33, 34, 36, 39, 40, 42, _
-                                 BF_MATER_VALUE, 46, 48, 51, 52, 54, 57, 58, 60}
+                                 45, 46, 48, 51, 52, 54, 57, 58, 60}
         nDat(2) = New Integer() {8, 10, 11, 12, 14, 17, 19, 18, 21, 16, 23, 22, 25}
         nDat(3) = New Integer() {7, 10, 11, 12, 14, 17, 20, 19, 22, 16, 24, 23, 26}
         ' Row 8 is not a model: it is the maternity layout, read only when tScale is 1 and the
         ' record's field 0 passes compSName.
         nDat(8) = New Integer() {8, 10, 11, 29, 12, 14, 17, 25, 20, 31, 32, 5, _
-                                 33, 34, 36, 39, 40, 42, BF_MATER_VALUE, 46, 48, 51, 52, 54, 57, 58, 60, _
+                                 33, 34, 36, 39, 40, 42, 45, 46, 48, 51, 52, 54, 57, 58, 60, _
                                  28, 3}
         ' Rows 5 and 6 hold only the 12 shared entries; the Select below has no case for them.
         nDat(5) = New Integer() {7, 9, 10, 11, 13, 16, 18, 17, 20, 15, 22, 21}
         nDat(4) = New Integer() {8, 10, 11, 12, 14, 17, 20, 19, 24, 16, 26, 25, _
-                                 31, AGE_VALUE, 35, 36, 38, 41, 42, 44, 47, 48, 50, 53, 54, 56, 59, 60, 62}
+                                 31, 30, 35, 36, 38, 41, 42, 44, 47, 48, 50, 53, 54, 56, 59, 60, 62}
         nDat(6) = New Integer() {7, 9, 10, 11, 13, 16, 19, 18, 21, 15, 23, 22}
 
         nDat(7) = New Integer() {7, 9, 10, 11, 13, 16, 19, 18, 21, 15, 23, 22, 20}

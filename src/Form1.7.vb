@@ -61,7 +61,7 @@ Partial Public Class Form1
         '
         ' Clear wrData Array
         '
-        For idx = 0 To AGE_VALUE
+        For idx = 0 To 30
             wrData(idx) = ""
         Next
 
@@ -471,7 +471,7 @@ Partial Public Class Form1
         ' are the date (6), the two values used for Bf_Mater (7 and 8) and Emb_Weit (9).
         ArIx(0) = {1, 9, 8, 6, 7, 5}
         ' MC-190
-        ArIx(1) = {1, 9, 8, 6, 7, 5, 28, 29, 10, AGE_VALUE}
+        ArIx(1) = {1, 9, 8, 6, 7, 5, 28, 29, 10, 30}
         ArIx(2) = {2, 9, 8, 6, 7, 5, 1}
         ArIx(3) = {1, 9, 7, 5, 6, 4, 8}
         ArIx(4) = {1, 9, 8, 6, 7, 5, 31}
@@ -610,7 +610,7 @@ Partial Public Class Form1
                         Bf_Mater.Value = ipVal
                     End If
 
-                    ' Emb_Weit comes from position AGE_VALUE of stData.
+                    ' Emb_Weit comes from position 30 of stData.
                     ipVal = Val(stData(ArIx(idx)(9)))
                     If ipVal < Emb_Weit.Minimum Then
                         Emb_Weit.Value = Emb_Weit.Minimum
