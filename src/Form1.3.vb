@@ -131,7 +131,7 @@ Partial Public Class Form1
         If ControlTable.Con_St = True Then
             If ControlTable.tScale <> 4 Then
                 Select Case ControlTable.sndCmd
-                    Case cmdMEreq, "q"
+                    Case cmdMEreq, cmdSTOP
                         ErrDisp(4)
                         EndProc(True)
                         ClosePort()
@@ -141,7 +141,7 @@ Partial Public Class Form1
                 End Select
             Else
                 Select Case ControlTable.sndCmd
-                    Case cmdMEreq, "q", "M1", cmdNPCmd
+                    Case cmdMEreq, cmdSTOP, cmdPCmd, cmdNPCmd
                         ErrDisp(4)
                         EndProc(True)
                         ClosePort()
@@ -201,7 +201,7 @@ Partial Public Class Form1
                 If Ret <> 0 Then
                     Debug.Print("T F S [1]: ret = {0} / {1}", Ret, ControlTable.sndCmd)
                     serialWrite(ControlTable.sndCmd, ControlTable.sndCmd, ControlTable.chkDat)
-                    If ControlTable.sndCmd <> "q" Then
+                    If ControlTable.sndCmd <> cmdSTOP Then
                         ControlTable.cntForeSnd += 1
                         If ControlTable.cntForeSnd > 3 Then
                             EndProc(False)
@@ -579,11 +579,11 @@ Partial Public Class Form1
                     ' "M1" is queued first for tScale 2, 3, 5, 6 and 7, and for tScale 4 only
                     ' outside Mode 0.
                     If ControlTable.tScale = 2 Or ControlTable.tScale = 3 Or ControlTable.tScale = 5 Or ControlTable.tScale = 6 Or ControlTable.tScale = 7 Then
-                        SendCmd("M1", False)
+                        SendCmd(cmdPCmd, False)
 
                     ElseIf ControlTable.tScale = 4 Then
                         If Not ControlTable.Mode = 0 Then
-                            SendCmd("M1", False)
+                            SendCmd(cmdPCmd, False)
                         End If
                     End If
                     SendCmd(cmdPTset, False)
@@ -627,7 +627,7 @@ Partial Public Class Form1
                         SendCmd(cmdEMWset, False)
 
                     ElseIf ControlTable.tScale = 4 Then
-                        SendCmd("D6", False)
+                        SendCmd(cmdGFset, False)
                     End If
                     ' Waist is sent only to tScale 3, and only when My.Settings.West is on (set by
                     ' WestOn/WestOff).
@@ -887,7 +887,7 @@ Partial Public Class Form1
         Try
             SerialPort1.DiscardInBuffer()
             recieveText = ""
-            SerialPort1.Write("M1" & vbCrLf)
+            SerialPort1.Write(cmdPCmd & vbCrLf)
             System.Threading.Thread.Sleep(1000)
 
         Catch ex As Exception

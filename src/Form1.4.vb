@@ -119,7 +119,7 @@ Partial Public Class Form1
                 EntInit()
                 ' Modes 1 and 3 send the same M1 command to the scale. They differ only in the
                 ' form layout.
-                ForceSendCmd("M1")
+                ForceSendCmd(cmdPCmd)
                 ID_No.Focus()
             Case 2 'Maternity
                 通常モードToolStripMenuItem1.Checked = False
@@ -137,7 +137,7 @@ Partial Public Class Form1
                 PCLengthMode.Checked = True
                 updPanel_i(3)
                 EntInit()
-                ForceSendCmd("M1")
+                ForceSendCmd(cmdPCmd)
                 ID_No.Focus()
         End Select
         ' The detail panel is shown only when DspMd is off. In maternity mode its title adds the

@@ -73,7 +73,7 @@ Partial Public Class Form1
         datbit = ""
         ' A command not listed falls through with sndcmd equal to cmd and an empty expected reply.
         Select Case cmd
-            Case "M1", cmdNPCmd, cmdMTmd, cmdPTreq, cmdBZreq, cmdDWreq, cmdWTEnt, cmdWTSkp, cmdLENEnt, cmdLENSkp, cmdSTQ
+            Case cmdPCmd, cmdNPCmd, cmdMTmd, cmdPTreq, cmdBZreq, cmdDWreq, cmdWTEnt, cmdWTSkp, cmdLENEnt, cmdLENSkp, cmdSTQ
                 datbit = "@" & vbCr & vbLf
             Case cmdMEreq
                 datbit = "@" & vbCr & vbLf
@@ -90,7 +90,7 @@ Partial Public Class Form1
                     Case 7      ' v2.0
                         datbit = ""
                 End Select
-            Case "q"    ' Quite mode
+            Case cmdSTOP    ' Quite mode
                 datbit = "@" & vbCr & vbLf
                 ' Lowercase "q" is sent as is when tScale is 2 or Mode is not 0.
                 If ControlTable.tScale <> 2 And ControlTable.Mode = 0 Then sndcmd = "Q"
@@ -322,9 +322,9 @@ Partial Public Class Form1
             Threading.Thread.Sleep(SLEEPTIME)
         End If
         Select Case cmd
-            Case "M1", cmdNPCmd, cmdMTmd  ' v0.92b
+            Case cmdPCmd, cmdNPCmd, cmdMTmd  ' v0.92b
                 datbit = "@" & vbCr & vbLf
-            Case "q"    ' Quite mode
+            Case cmdSTOP    ' Quite mode
                 datbit = "@" & vbCr & vbLf
                 If ControlTable.tScale <> 2 And ControlTable.Mode = 0 Then sndcmd = "Q"
             Case Else

@@ -765,7 +765,7 @@ Partial Public Class Form1
                 ForceSendCmd(cmdNPCmd)
             Case 1, 3
                 ' Check Connection
-                ForceSendCmd("M1")
+                ForceSendCmd(cmdPCmd)
             Case 2
                 ' Check Connection
                 ForceSendCmd(cmdMTmd)
@@ -1068,7 +1068,7 @@ Partial Public Class Form1
         ' The stop command "q" is sent only when not printing and when Mode is not 0.
         If (ControlTable.printMode = False) Then
             ' Stop Mode Change Measure
-            If ControlTable.Mode <> 0 Then ForceSendCmd("q")
+            If ControlTable.Mode <> 0 Then ForceSendCmd(cmdSTOP)
         End If
         ' With psw True only the stop steps run, and the buttons, menu and status stay as they
         ' are. staSca is reset to -1 in both cases.
