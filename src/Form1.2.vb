@@ -181,7 +181,7 @@ Partial Public Class Form1
     Private Sub Form1_KeyUp(sender As Object, e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             ' Enter moves focus forward like Tab, and Shift+Enter moves it backward.
-            ProcessTabKey((Not e.Shift))
+            ProcessTabKey(Not e.Shift)
             e.Handled = True
         End If
     End Sub

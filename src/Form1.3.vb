@@ -365,53 +365,53 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub PrintSheetCnt_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintSheetCnt.Enter
-        tsLabel1.Text() = My.Resources.stHelp6
+        tsLabel1.Text = My.Resources.stHelp6
 
     End Sub
 
     Private Sub Birthday_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Birthday.Enter
-        tsLabel1.Text() = My.Resources.stHelp7
+        tsLabel1.Text = My.Resources.stHelp7
     End Sub
 
     Private Sub Bf_Mater_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bf_Mater.Enter
-        tsLabel1.Text() = My.Resources.stHelp8
+        tsLabel1.Text = My.Resources.stHelp8
     End Sub
     Private Sub Emb_Weit_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Emb_Weit.Enter
-        tsLabel1.Text() = My.Resources.stHelp9
+        tsLabel1.Text = My.Resources.stHelp9
     End Sub
     Private Sub West_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles West.Enter
-        tsLabel1.Text() = My.Resources.stHelpA
+        tsLabel1.Text = My.Resources.stHelpA
     End Sub
     Private Sub GoalFat_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoalFat.Enter
-        tsLabel1.Text() = My.Resources.stHelpB
+        tsLabel1.Text = My.Resources.stHelpB
     End Sub
 
     Private Sub ID_No_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles ID_No.Validated
         retrimID()
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
     End Sub
 
     ''' <summary>
     ''' Rewrites the shown text from Value so the display matches the value that will be sent.
     ''' </summary>
     Private Sub Cloth_Wei_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cloth_Wei.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         Cloth_Wei.Text = Cloth_Wei.Value.ToString
         Cloth_Wei.Refresh()
     End Sub
 
     Private Sub Length_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Length.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         Length.Text = Length.Value.ToString
         Length.Refresh()
 
     End Sub
     Private Sub selSex_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles selSex.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
 
     End Sub
     Private Sub Age_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Age.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         Age.Text = Age.Value.ToString
         Age.Refresh()
 
@@ -427,37 +427,37 @@ Partial Public Class Form1
                 Label43.Text = "出産日"
             End If
         End If
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
 
     End Sub
     Private Sub PrintSheetCnt_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintSheetCnt.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
 
     End Sub
     Private Sub Birthday_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Birthday.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
 
     End Sub
 
 
     Private Sub Bf_Mater_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bf_Mater.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         Bf_Mater.Text = Bf_Mater.Value.ToString
         Bf_Mater.Refresh()
 
     End Sub
     Private Sub Emb_Weit_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Emb_Weit.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         Emb_Weit.Text = Emb_Weit.Value.ToString
         Emb_Weit.Refresh()
     End Sub
     Private Sub West_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles West.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         West.Text = West.Value.ToString
         West.Refresh()
     End Sub
     Private Sub GoalFat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoalFat.Validated
-        tsLabel1.Text() = " "
+        tsLabel1.Text = " "
         GoalFat.Text = GoalFat.Value.ToString
         GoalFat.Refresh()
     End Sub
@@ -487,12 +487,12 @@ Partial Public Class Form1
             ErrDisp(9)
             checkConnect()
         Else
-            Print.Enabled() = False
+            Print.Enabled = False
             ' Mode 0 sends no settings. It only arms data reception for results the scale sends by
             ' itself.
             If ControlTable.Mode = 0 Then
-                Mes_Stop.Enabled() = True
-                Mes_Start.Enabled() = False
+                Mes_Stop.Enabled = True
+                Mes_Start.Enabled = False
                 ControlTable.datRecMode = True
                 notStatus(8)
                 MenuStrip1.Enabled = False ' 測定中に弄って貰いたくない。
@@ -642,8 +642,8 @@ Partial Public Class Form1
                     ' The UI switches to measuring only if the measurement request was queued. The
                     ' progress maximum is the queue length at this point.
                     If SendCmd(cmdMEreq, False) Then
-                        Mes_Stop.Enabled() = True
-                        Mes_Start.Enabled() = False
+                        Mes_Stop.Enabled = True
+                        Mes_Start.Enabled = False
                         ControlTable.autoMode = 1
                         tsProgBar.Minimum = 0
                         tsProgBar.Maximum = SendQueue0.Count

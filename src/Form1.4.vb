@@ -298,7 +298,7 @@ Partial Public Class Form1
                 End If
                 cmd = cmd.Substring(0, 1)
                 Debug.Print("Case Else : " + recieveText)
-                If (recieveText = "F2" & Chr(&HD)) Then
+                If (recieveText = "F2" & vbCr) Then
                     Debug.Print("F2きたよ！ : " + recieveText)
                 End If
                 ' A reply starting with "@" or "!" is a data line. Data-wait mode is switched on

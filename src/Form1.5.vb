@@ -278,9 +278,9 @@ Partial Public Class Form1
                 datbit = "@" & vbCr & vbLf
         End Select
 
-        ' mode is Boolean, so comparing it with 0 tests for False. False queues the command and
-        ' True writes it at once. ForceSendCmd passes 0, so its fallback always queues.
-        If mode = 0 Then
+        ' False queues the command and True writes it at once. ForceSendCmd passes False, so its
+        ' fallback always queues.
+        If Not mode Then
             ' When the connection is down nothing is queued. Error 9 is shown and the port closed.
             If Not ControlTable.Con_St Then
                 ErrDisp(9)
@@ -330,7 +330,7 @@ Partial Public Class Form1
             Case Else
                 ' Other commands go through SendCmd in queued mode, so they are not written now
                 ' and flForSnd is left unchanged.
-                Return SendCmd(cmd, 0)  ' Call Send Command
+                Return SendCmd(cmd, False)  ' Call Send Command
         End Select
         Debug.Print("Data Force Send(D)  -> " & sndcmd)
 
@@ -417,12 +417,12 @@ Partial Public Class Form1
                 str1 = My.Resources.Msg7
                 str2 = My.Resources.ErText0     ' v1.22
             Case 6  ' 3回やっても ERることがあり   '応答がありませんが
-                ' Error 6 appends the last received text, clears it, calls EndProc(0) and clears
+                ' Error 6 appends the last received text, clears it, calls EndProc(False) and clears
                 ' fDR. The other cases only show the message.
                 str1 = My.Resources.Msg6 & recieveText
                 str2 = My.Resources.ErText0
                 recieveText = ""
-                EndProc(0)
+                EndProc(False)
                 ControlTable.fDR = False
             Case 7  ' Alkon　Not Connected
                 str1 = My.Resources.Msg2

@@ -35,7 +35,7 @@ Partial Public Class Form1
             mDay = 0
             WeekNumber = 0
         Else
-            Dim dtString As Object
+            Dim dtStart As Date
             Dim dtBirth As DateTime = CDate(bDate)
             '斷產後幾天
             If (mode = "3") Then
@@ -44,20 +44,20 @@ Partial Public Class Form1
                 ' it is the first such day on or after dtNow.
                 dtBirth = DateSerial(Year(CDate(dtTo)), dtBirth.Month, dtBirth.Day)
                 If dtBirth < CDate(dtTo) Then dtBirth = dtBirth.AddYears(1)
-                dtString = DateAdd(DateInterval.Day, -280, dtBirth)
-                days = DateDiff(DateInterval.Day, CDate(dtString), CDate(dtTo))
+                dtStart = DateAdd(DateInterval.Day, -280, dtBirth)
+                days = DateDiff(DateInterval.Day, dtStart, CDate(dtTo))
                 '斷孕期(生產當日)
             ElseIf (mode = "4") Then
-                dtString = DateSerial(dtBirth.Year, dtBirth.Month, dtBirth.Day)
-                days = DateDiff(DateInterval.Day, CDate(dtString), CDate(dtTo))
+                dtStart = DateSerial(dtBirth.Year, dtBirth.Month, dtBirth.Day)
+                days = DateDiff(DateInterval.Day, dtStart, CDate(dtTo))
                 ' If dtNow falls before bDate, the count starts from the same day one year earlier
                 ' instead.
                 If days < 0 Then
-                    dtString = DateSerial(dtBirth.Year - 1, dtBirth.Month, dtBirth.Day)
+                    dtStart = DateSerial(dtBirth.Year - 1, dtBirth.Month, dtBirth.Day)
                 Else
-                    dtString = DateSerial(dtBirth.Year, dtBirth.Month, dtBirth.Day)
+                    dtStart = DateSerial(dtBirth.Year, dtBirth.Month, dtBirth.Day)
                 End If
-                days = DateDiff(DateInterval.Day, CDate(dtString), CDate(dtTo))
+                days = DateDiff(DateInterval.Day, dtStart, CDate(dtTo))
             End If
             ' Any mode other than 3 or 4 leaves days at 0, and a negative count gives a negative
             ' remainder.
