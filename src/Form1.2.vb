@@ -459,7 +459,7 @@ Partial Public Class Form1
         Dim oDInf As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(backupPath)
         ' Listing the folder raises UnauthorizedAccessException for a folder the process cannot
         ' open, before BupDir is stored, so that folder is never saved to the settings.
-        Dim ds As System.IO.FileSystemInfo() = oDInf.GetFileSystemInfos()
+        oDInf.GetFileSystemInfos()
         My.Settings.BupDir = backupPath
 
         bkFlName = backupPath & bkFlName
@@ -524,7 +524,7 @@ Partial Public Class Form1
 
     Private Sub Scale_Name_Click(sender As Object, e As EventArgs) Handles Scale_Name.Click
         ' Select Scale
-        Dim sStr As Dialog2
+        Dim fDlag As Dialog2
         Dim result As System.Windows.Forms.DialogResult
         Dim shft, ctrl As Boolean
 
@@ -537,9 +537,9 @@ Partial Public Class Form1
         Else
             Return
         End If
-        sStr = New Dialog2
-        result = sStr.ShowDialog()
-        sStr.Dispose()
+        fDlag = New Dialog2
+        result = fDlag.ShowDialog()
+        fDlag.Dispose()
         If result = System.Windows.Forms.DialogResult.OK Then
             ' Re-applies whatever scale ControlTable.tScale holds once the dialog returns OK.
             procSelectScale(ControlTable.tScale)

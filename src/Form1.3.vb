@@ -470,18 +470,17 @@ Partial Public Class Form1
             Return
         End If
         Y_i = DtListView.CurrentCell.RowIndex
-        Dim rowIndex As Integer = DtListView.CurrentCell.RowIndex
         Dim colIndex As Integer = DtListView.CurrentCell.ColumnIndex
         Debug.Print("CM: idx = {0} : Y = {1} ", Y_i, Y_s)
         Dim s As String = String.Format( _
-                    "Row: {0}, Column: {1}", rowIndex, colIndex)
+                    "Row: {0}, Column: {1}", Y_i, colIndex)
         Debug.Print(s)
         ControlTable.cntDsp = Y_i
         ReDspCtl(Y_i, DtListView.RowCount)
     End Sub
 
     Private Sub Mes_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mes_Start.Click 'ButtonMesStart
-        Dim ID_Str As String
+        Dim sMsg As String
         dspStaMsg(8)
         If ControlTable.Con_St = False Then
             ErrDisp(9)
@@ -501,25 +500,25 @@ Partial Public Class Form1
                 If Me.selSex.SelectedIndex = -1 Then
                     Me.selSex.Focus()
                     If ControlTable.tScale = 1 And ControlTable.Mode = 2 Then
-                        ID_Str = My.Resources.stHelp31
+                        sMsg = My.Resources.stHelp31
                     Else
-                        ID_Str = My.Resources.stHelp3
+                        sMsg = My.Resources.stHelp3
                     End If
-                    MessageBox.Show(ID_Str, "性別", MessageBoxButtons.OK, _
+                    MessageBox.Show(sMsg, "性別", MessageBoxButtons.OK, _
                     MessageBoxIcon.Exclamation)
                 ElseIf Me.Body_type.SelectedIndex = -1 Then
                     Me.Body_type.Focus()
                     If ControlTable.tScale = 1 And ControlTable.Mode = 2 Then
-                        ID_Str = My.Resources.stHelp51
+                        sMsg = My.Resources.stHelp51
                     Else
                         If ControlTable.tScale = 4 Then
-                            ID_Str = My.Resources.stHelp52
+                            sMsg = My.Resources.stHelp52
                         Else
-                            ID_Str = My.Resources.stHelp5
+                            sMsg = My.Resources.stHelp5
                         End If
 
                     End If
-                    MessageBox.Show(ID_Str, "体型", MessageBoxButtons.OK, _
+                    MessageBox.Show(sMsg, "体型", MessageBoxButtons.OK, _
                     MessageBoxIcon.Exclamation)
                 Else
 
@@ -540,11 +539,9 @@ Partial Public Class Form1
                                 '?定を開始しません
                                 Debug.Print("Response = {0}", bkrData)
                                 bkrData = ""
-                                Dim msg0 As String = My.Resources.stHelpC
-
                                 '（エラー）という表題のダイアログボックスを表示する
                                 '「OK」ボタンが選択された時は、DialogResult.OKが返される
-                                MessageBox.Show(msg0, "エラー", _
+                                MessageBox.Show(My.Resources.stHelpC, "エラー", _
                                     MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 Return
                             Else
@@ -922,9 +919,7 @@ Partial Public Class Form1
     Private Function DumpStr(ByVal dat As String) As String
         Dim reStr As String
         Dim idx As Integer
-        Dim hData As String
         reStr = " "
-        hData = " "
         If dat = "" Then  'Equalsでも可
             Return reStr
         End If

@@ -112,7 +112,7 @@ Partial Public Class Form1
                     Case 4
                         ' Parse throws on an empty, non-digit or over-range ID, and the exception
                         ' leaves SendCmd before anything is queued.
-                        Dim id As UInt64 = UInt64.Parse(ID_No.Text)    ' v1.22
+                        UInt64.Parse(ID_No.Text)    ' v1.22
                         sndcmd = cmd & datbit  ' v1.22
                         datbit = cmd & vbCr & vbLf           ' v102g
                 End Select

@@ -267,23 +267,23 @@ Partial Public Class Form1
         Dim all As New ArrayList
         Dim idx As Integer
         Dim rec() As String
-        Dim tempFields As Microsoft.VisualBasic.FileIO.TextFieldParser
-        tempFields = New Microsoft.VisualBasic.FileIO.TextFieldParser(csvFileName, SerialEncoding)
+        Dim parser As Microsoft.VisualBasic.FileIO.TextFieldParser
+        parser = New Microsoft.VisualBasic.FileIO.TextFieldParser(csvFileName, SerialEncoding)
 
-        tempFields.TextFieldType = FileIO.FieldType.Delimited
-        tempFields.Delimiters = New String() {","}
+        parser.TextFieldType = FileIO.FieldType.Delimited
+        parser.Delimiters = New String() {","}
         ' Quoted fields may contain commas, and surrounding spaces are trimmed.
-        tempFields.HasFieldsEnclosedInQuotes = True
-        tempFields.TrimWhiteSpace = True
+        parser.HasFieldsEnclosedInQuotes = True
+        parser.TrimWhiteSpace = True
 
 
         Try
-            While Not tempFields.EndOfData
-                rec = tempFields.ReadFields()
+            While Not parser.EndOfData
+                rec = parser.ReadFields()
                 all.Add(rec)
             End While
         Finally
-            tempFields.Close()
+            parser.Close()
         End Try
 
         For idx = stPos To all.Count - 1
@@ -355,9 +355,8 @@ Partial Public Class Form1
     ''' match in the last element makes idx + 1 out of range and throws.
     ''' </summary>
     Private Function getPrm(ByVal strAr() As String, ByVal stHed As String) As String
-        Dim val As String = ""
+        Dim val As String = "******"
         Dim idx As Integer
-        val = "******"
         For idx = 0 To strAr.Length - 1
             If stHed = strAr(idx) Then
                 val = strAr(idx + 1)
