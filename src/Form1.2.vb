@@ -487,11 +487,11 @@ Partial Public Class Form1
         procSelectScale(1)
     End Sub
 
-    Private Sub MC320ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DC320ToolStripMenuItem.Click
+    Private Sub DC320ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DC320ToolStripMenuItem.Click
         procSelectScale(2)
     End Sub
 
-    Private Sub MC250ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DC250ToolStripMenuItem.Click
+    Private Sub DC250ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DC250ToolStripMenuItem.Click
         procSelectScale(3)
     End Sub
 

@@ -47,12 +47,12 @@ Partial Public Class Form1
 #Region "PROCESS MEASURED DATA(SUBROUTINE)"
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna320(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -104,12 +104,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna190(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -154,12 +154,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna980(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -215,12 +215,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna250(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -262,12 +262,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna217(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -310,12 +310,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna430(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         '
@@ -359,12 +359,12 @@ Partial Public Class Form1
     End Sub
 
     '---------------------------------------------------------------------------------------
-    ' Process Data Analyze Mode, it's called from doc_DTchrVal()
+    ' Process Data Analyze Mode, it's called from rcvData2Arr()
     '
     '   Args        : ByRef String Array - CSV Data to save measured result
     '                 ByRef String Array - Raw Data from Serial communication
     '   Returns     : None
-    '   Extended    : DeviceState.flDatAna
+    '   Extended    : ControlTable.flDatAna
     '---------------------------------------------------------------------------------------
     Private Sub recDatAna270(ByRef csvRec As ArrayList, ByRef tmpRec As ArrayList)
         Dim i, j, k As Integer
@@ -1054,7 +1054,7 @@ Partial Public Class Form1
     ' Subroutine to End Process 
     '   Args        : (BOOL) psw (=True only terminate process)
     '   Returns     : None
-    '   Extended    : DeviceState.printMode, DeviceState.datRecMode, DeviceState.staSca
+    '   Extended    : ControlTable.printMode, ControlTable.datRecMode, ControlTable.staSca
     '---------------------------------------------------------------------------------------
     Private Sub EndProc(ByVal psw As Boolean)
 
