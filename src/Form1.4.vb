@@ -3,13 +3,6 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "定数・変数"
-
-#End Region
-
-#Region "コントロール"
-#End Region
-
 #Region "リストビュー"
     Private Sub updateLstView()
         Col_Date.Visible = My.Settings.測定日時

@@ -1,13 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows フォーム デザイナで生成されたコード "
-
-    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
-    'Windows フォーム デザイナを使用して変更できます。  
-    'コード エディタを使って変更しないでください。
-#End Region
-
     '========================================================================="
     '     GENERAL VBASIC CODE  IN This file   "
     '     Make Data to Send to AND Send                           V2.1x "
