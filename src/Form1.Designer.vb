@@ -193,21 +193,21 @@ Partial Class Form1
         Me.Label40 = New System.Windows.Forms.Label
         Me.Label41 = New System.Windows.Forms.Label
         Me.Label42 = New System.Windows.Forms.Label
-        Me.FrontRightLabel = New System.Windows.Forms.Label
-        Me.FrontLeftLabel = New System.Windows.Forms.Label
-        Me.FrontRightAltLabel = New System.Windows.Forms.Label
-        Me.FrontLeftAltLabel = New System.Windows.Forms.Label
-        Me.FrontTrunkLabel = New System.Windows.Forms.Label
-        Me.RearRightLabel = New System.Windows.Forms.Label
-        Me.RearLeftLabel = New System.Windows.Forms.Label
-        Me.RearRightAltLabel = New System.Windows.Forms.Label
-        Me.RearLeftAltLabel = New System.Windows.Forms.Label
-        Me.RearTrunkLabel = New System.Windows.Forms.Label
-        Me.MidRightLabel = New System.Windows.Forms.Label
-        Me.MidLeftLabel = New System.Windows.Forms.Label
-        Me.MidRightAltLabel = New System.Windows.Forms.Label
-        Me.MidLeftAltLabel = New System.Windows.Forms.Label
-        Me.MidTrunkLabel = New System.Windows.Forms.Label
+        Me.FatRateRightLegLabel = New System.Windows.Forms.Label
+        Me.FatRateLeftLegLabel = New System.Windows.Forms.Label
+        Me.FatRateRightArmLabel = New System.Windows.Forms.Label
+        Me.FatRateLeftArmLabel = New System.Windows.Forms.Label
+        Me.FatRateTrunkLabel = New System.Windows.Forms.Label
+        Me.FatMassRightLegLabel = New System.Windows.Forms.Label
+        Me.FatMassLeftLegLabel = New System.Windows.Forms.Label
+        Me.FatMassRightArmLabel = New System.Windows.Forms.Label
+        Me.FatMassLeftArmLabel = New System.Windows.Forms.Label
+        Me.FatMassTrunkLabel = New System.Windows.Forms.Label
+        Me.MuscleRightLegLabel = New System.Windows.Forms.Label
+        Me.MuscleLeftLegLabel = New System.Windows.Forms.Label
+        Me.MuscleRightArmLabel = New System.Windows.Forms.Label
+        Me.MuscleLeftArmLabel = New System.Windows.Forms.Label
+        Me.MuscleTrunkLabel = New System.Windows.Forms.Label
         Me.isAthIdx = New System.Windows.Forms.TextBox
         Me.isGoalFat = New System.Windows.Forms.TextBox
         Me.isOrgAge = New System.Windows.Forms.TextBox
@@ -1873,21 +1873,21 @@ Partial Class Form1
         Me.Tbl_Panel.Controls.Add(Me.Label40, 0, 1)
         Me.Tbl_Panel.Controls.Add(Me.Label41, 0, 2)
         Me.Tbl_Panel.Controls.Add(Me.Label42, 0, 3)
-        Me.Tbl_Panel.Controls.Add(Me.FrontRightLabel, 1, 1)
-        Me.Tbl_Panel.Controls.Add(Me.FrontLeftLabel, 2, 1)
-        Me.Tbl_Panel.Controls.Add(Me.FrontRightAltLabel, 3, 1)
-        Me.Tbl_Panel.Controls.Add(Me.FrontLeftAltLabel, 4, 1)
-        Me.Tbl_Panel.Controls.Add(Me.FrontTrunkLabel, 5, 1)
-        Me.Tbl_Panel.Controls.Add(Me.RearRightLabel, 1, 2)
-        Me.Tbl_Panel.Controls.Add(Me.RearLeftLabel, 2, 2)
-        Me.Tbl_Panel.Controls.Add(Me.RearRightAltLabel, 3, 2)
-        Me.Tbl_Panel.Controls.Add(Me.RearLeftAltLabel, 4, 2)
-        Me.Tbl_Panel.Controls.Add(Me.RearTrunkLabel, 5, 2)
-        Me.Tbl_Panel.Controls.Add(Me.MidRightLabel, 1, 3)
-        Me.Tbl_Panel.Controls.Add(Me.MidLeftLabel, 2, 3)
-        Me.Tbl_Panel.Controls.Add(Me.MidRightAltLabel, 3, 3)
-        Me.Tbl_Panel.Controls.Add(Me.MidLeftAltLabel, 4, 3)
-        Me.Tbl_Panel.Controls.Add(Me.MidTrunkLabel, 5, 3)
+        Me.Tbl_Panel.Controls.Add(Me.FatRateRightLegLabel, 1, 1)
+        Me.Tbl_Panel.Controls.Add(Me.FatRateLeftLegLabel, 2, 1)
+        Me.Tbl_Panel.Controls.Add(Me.FatRateRightArmLabel, 3, 1)
+        Me.Tbl_Panel.Controls.Add(Me.FatRateLeftArmLabel, 4, 1)
+        Me.Tbl_Panel.Controls.Add(Me.FatRateTrunkLabel, 5, 1)
+        Me.Tbl_Panel.Controls.Add(Me.FatMassRightLegLabel, 1, 2)
+        Me.Tbl_Panel.Controls.Add(Me.FatMassLeftLegLabel, 2, 2)
+        Me.Tbl_Panel.Controls.Add(Me.FatMassRightArmLabel, 3, 2)
+        Me.Tbl_Panel.Controls.Add(Me.FatMassLeftArmLabel, 4, 2)
+        Me.Tbl_Panel.Controls.Add(Me.FatMassTrunkLabel, 5, 2)
+        Me.Tbl_Panel.Controls.Add(Me.MuscleRightLegLabel, 1, 3)
+        Me.Tbl_Panel.Controls.Add(Me.MuscleLeftLegLabel, 2, 3)
+        Me.Tbl_Panel.Controls.Add(Me.MuscleRightArmLabel, 3, 3)
+        Me.Tbl_Panel.Controls.Add(Me.MuscleLeftArmLabel, 4, 3)
+        Me.Tbl_Panel.Controls.Add(Me.MuscleTrunkLabel, 5, 3)
         Me.Tbl_Panel.Location = New System.Drawing.Point(8, 387)
         Me.Tbl_Panel.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
         Me.Tbl_Panel.Name = "Tbl_Panel"
@@ -1999,171 +1999,171 @@ Partial Class Form1
         Me.Label42.Text = "筋肉量(kg)"
         Me.Label42.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'FrontRightLabel
+        'FatRateRightLegLabel
         '
-        Me.FrontRightLabel.AutoSize = True
-        Me.FrontRightLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FrontRightLabel.Location = New System.Drawing.Point(116, 50)
-        Me.FrontRightLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.FrontRightLabel.Name = "FR"
-        Me.FrontRightLabel.Size = New System.Drawing.Size(72, 48)
-        Me.FrontRightLabel.TabIndex = 8
-        Me.FrontRightLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatRateRightLegLabel.AutoSize = True
+        Me.FatRateRightLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatRateRightLegLabel.Location = New System.Drawing.Point(116, 50)
+        Me.FatRateRightLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatRateRightLegLabel.Name = "FR"
+        Me.FatRateRightLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatRateRightLegLabel.TabIndex = 8
+        Me.FatRateRightLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'FrontLeftLabel
+        'FatRateLeftLegLabel
         '
-        Me.FrontLeftLabel.AutoSize = True
-        Me.FrontLeftLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FrontLeftLabel.Location = New System.Drawing.Point(197, 50)
-        Me.FrontLeftLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.FrontLeftLabel.Name = "FL"
-        Me.FrontLeftLabel.Size = New System.Drawing.Size(72, 48)
-        Me.FrontLeftLabel.TabIndex = 9
-        Me.FrontLeftLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatRateLeftLegLabel.AutoSize = True
+        Me.FatRateLeftLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatRateLeftLegLabel.Location = New System.Drawing.Point(197, 50)
+        Me.FatRateLeftLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatRateLeftLegLabel.Name = "FL"
+        Me.FatRateLeftLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatRateLeftLegLabel.TabIndex = 9
+        Me.FatRateLeftLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'FrontRightAltLabel
+        'FatRateRightArmLabel
         '
-        Me.FrontRightAltLabel.AutoSize = True
-        Me.FrontRightAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FrontRightAltLabel.Location = New System.Drawing.Point(278, 50)
-        Me.FrontRightAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.FrontRightAltLabel.Name = "FR_a"
-        Me.FrontRightAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.FrontRightAltLabel.TabIndex = 10
-        Me.FrontRightAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatRateRightArmLabel.AutoSize = True
+        Me.FatRateRightArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatRateRightArmLabel.Location = New System.Drawing.Point(278, 50)
+        Me.FatRateRightArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatRateRightArmLabel.Name = "FR_a"
+        Me.FatRateRightArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatRateRightArmLabel.TabIndex = 10
+        Me.FatRateRightArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'FrontLeftAltLabel
+        'FatRateLeftArmLabel
         '
-        Me.FrontLeftAltLabel.AutoSize = True
-        Me.FrontLeftAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FrontLeftAltLabel.Location = New System.Drawing.Point(359, 50)
-        Me.FrontLeftAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.FrontLeftAltLabel.Name = "FL_a"
-        Me.FrontLeftAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.FrontLeftAltLabel.TabIndex = 11
-        Me.FrontLeftAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatRateLeftArmLabel.AutoSize = True
+        Me.FatRateLeftArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatRateLeftArmLabel.Location = New System.Drawing.Point(359, 50)
+        Me.FatRateLeftArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatRateLeftArmLabel.Name = "FL_a"
+        Me.FatRateLeftArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatRateLeftArmLabel.TabIndex = 11
+        Me.FatRateLeftArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'FrontTrunkLabel
+        'FatRateTrunkLabel
         '
-        Me.FrontTrunkLabel.AutoSize = True
-        Me.FrontTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FrontTrunkLabel.Location = New System.Drawing.Point(440, 50)
-        Me.FrontTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.FrontTrunkLabel.Name = "FT"
-        Me.FrontTrunkLabel.Size = New System.Drawing.Size(73, 48)
-        Me.FrontTrunkLabel.TabIndex = 12
-        Me.FrontTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatRateTrunkLabel.AutoSize = True
+        Me.FatRateTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatRateTrunkLabel.Location = New System.Drawing.Point(440, 50)
+        Me.FatRateTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatRateTrunkLabel.Name = "FT"
+        Me.FatRateTrunkLabel.Size = New System.Drawing.Size(73, 48)
+        Me.FatRateTrunkLabel.TabIndex = 12
+        Me.FatRateTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'RearRightLabel
+        'FatMassRightLegLabel
         '
-        Me.RearRightLabel.AutoSize = True
-        Me.RearRightLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RearRightLabel.Location = New System.Drawing.Point(116, 99)
-        Me.RearRightLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.RearRightLabel.Name = "RR"
-        Me.RearRightLabel.Size = New System.Drawing.Size(72, 48)
-        Me.RearRightLabel.TabIndex = 13
-        Me.RearRightLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatMassRightLegLabel.AutoSize = True
+        Me.FatMassRightLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatMassRightLegLabel.Location = New System.Drawing.Point(116, 99)
+        Me.FatMassRightLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatMassRightLegLabel.Name = "RR"
+        Me.FatMassRightLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatMassRightLegLabel.TabIndex = 13
+        Me.FatMassRightLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'RearLeftLabel
+        'FatMassLeftLegLabel
         '
-        Me.RearLeftLabel.AutoSize = True
-        Me.RearLeftLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RearLeftLabel.Location = New System.Drawing.Point(197, 99)
-        Me.RearLeftLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.RearLeftLabel.Name = "RL"
-        Me.RearLeftLabel.Size = New System.Drawing.Size(72, 48)
-        Me.RearLeftLabel.TabIndex = 14
-        Me.RearLeftLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatMassLeftLegLabel.AutoSize = True
+        Me.FatMassLeftLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatMassLeftLegLabel.Location = New System.Drawing.Point(197, 99)
+        Me.FatMassLeftLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatMassLeftLegLabel.Name = "RL"
+        Me.FatMassLeftLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatMassLeftLegLabel.TabIndex = 14
+        Me.FatMassLeftLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'RearRightAltLabel
+        'FatMassRightArmLabel
         '
-        Me.RearRightAltLabel.AutoSize = True
-        Me.RearRightAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RearRightAltLabel.Location = New System.Drawing.Point(278, 99)
-        Me.RearRightAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.RearRightAltLabel.Name = "RR_a"
-        Me.RearRightAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.RearRightAltLabel.TabIndex = 15
-        Me.RearRightAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatMassRightArmLabel.AutoSize = True
+        Me.FatMassRightArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatMassRightArmLabel.Location = New System.Drawing.Point(278, 99)
+        Me.FatMassRightArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatMassRightArmLabel.Name = "RR_a"
+        Me.FatMassRightArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatMassRightArmLabel.TabIndex = 15
+        Me.FatMassRightArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'RearLeftAltLabel
+        'FatMassLeftArmLabel
         '
-        Me.RearLeftAltLabel.AutoSize = True
-        Me.RearLeftAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RearLeftAltLabel.Location = New System.Drawing.Point(359, 99)
-        Me.RearLeftAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.RearLeftAltLabel.Name = "RL_a"
-        Me.RearLeftAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.RearLeftAltLabel.TabIndex = 16
-        Me.RearLeftAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatMassLeftArmLabel.AutoSize = True
+        Me.FatMassLeftArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatMassLeftArmLabel.Location = New System.Drawing.Point(359, 99)
+        Me.FatMassLeftArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatMassLeftArmLabel.Name = "RL_a"
+        Me.FatMassLeftArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.FatMassLeftArmLabel.TabIndex = 16
+        Me.FatMassLeftArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'RearTrunkLabel
+        'FatMassTrunkLabel
         '
-        Me.RearTrunkLabel.AutoSize = True
-        Me.RearTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RearTrunkLabel.Location = New System.Drawing.Point(440, 99)
-        Me.RearTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.RearTrunkLabel.Name = "RT"
-        Me.RearTrunkLabel.Size = New System.Drawing.Size(73, 48)
-        Me.RearTrunkLabel.TabIndex = 17
-        Me.RearTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FatMassTrunkLabel.AutoSize = True
+        Me.FatMassTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FatMassTrunkLabel.Location = New System.Drawing.Point(440, 99)
+        Me.FatMassTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.FatMassTrunkLabel.Name = "RT"
+        Me.FatMassTrunkLabel.Size = New System.Drawing.Size(73, 48)
+        Me.FatMassTrunkLabel.TabIndex = 17
+        Me.FatMassTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'MidRightLabel
+        'MuscleRightLegLabel
         '
-        Me.MidRightLabel.AutoSize = True
-        Me.MidRightLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MidRightLabel.Location = New System.Drawing.Point(116, 148)
-        Me.MidRightLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.MidRightLabel.Name = "mR"
-        Me.MidRightLabel.Size = New System.Drawing.Size(72, 48)
-        Me.MidRightLabel.TabIndex = 18
-        Me.MidRightLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.MuscleRightLegLabel.AutoSize = True
+        Me.MuscleRightLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MuscleRightLegLabel.Location = New System.Drawing.Point(116, 148)
+        Me.MuscleRightLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.MuscleRightLegLabel.Name = "mR"
+        Me.MuscleRightLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.MuscleRightLegLabel.TabIndex = 18
+        Me.MuscleRightLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'MidLeftLabel
+        'MuscleLeftLegLabel
         '
-        Me.MidLeftLabel.AutoSize = True
-        Me.MidLeftLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.MidLeftLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MidLeftLabel.Location = New System.Drawing.Point(197, 148)
-        Me.MidLeftLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.MidLeftLabel.Name = "mL"
-        Me.MidLeftLabel.Size = New System.Drawing.Size(72, 48)
-        Me.MidLeftLabel.TabIndex = 20
-        Me.MidLeftLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.MuscleLeftLegLabel.AutoSize = True
+        Me.MuscleLeftLegLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MuscleLeftLegLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MuscleLeftLegLabel.Location = New System.Drawing.Point(197, 148)
+        Me.MuscleLeftLegLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.MuscleLeftLegLabel.Name = "mL"
+        Me.MuscleLeftLegLabel.Size = New System.Drawing.Size(72, 48)
+        Me.MuscleLeftLegLabel.TabIndex = 20
+        Me.MuscleLeftLegLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'MidRightAltLabel
+        'MuscleRightArmLabel
         '
-        Me.MidRightAltLabel.AutoSize = True
-        Me.MidRightAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MidRightAltLabel.Location = New System.Drawing.Point(278, 148)
-        Me.MidRightAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.MidRightAltLabel.Name = "mr_a"
-        Me.MidRightAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.MidRightAltLabel.TabIndex = 21
-        Me.MidRightAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.MuscleRightArmLabel.AutoSize = True
+        Me.MuscleRightArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MuscleRightArmLabel.Location = New System.Drawing.Point(278, 148)
+        Me.MuscleRightArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.MuscleRightArmLabel.Name = "mr_a"
+        Me.MuscleRightArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.MuscleRightArmLabel.TabIndex = 21
+        Me.MuscleRightArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'MidLeftAltLabel
+        'MuscleLeftArmLabel
         '
-        Me.MidLeftAltLabel.AutoSize = True
-        Me.MidLeftAltLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MidLeftAltLabel.Location = New System.Drawing.Point(359, 148)
-        Me.MidLeftAltLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.MidLeftAltLabel.Name = "ml_a"
-        Me.MidLeftAltLabel.Size = New System.Drawing.Size(72, 48)
-        Me.MidLeftAltLabel.TabIndex = 22
-        Me.MidLeftAltLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.MuscleLeftArmLabel.AutoSize = True
+        Me.MuscleLeftArmLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MuscleLeftArmLabel.Location = New System.Drawing.Point(359, 148)
+        Me.MuscleLeftArmLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.MuscleLeftArmLabel.Name = "ml_a"
+        Me.MuscleLeftArmLabel.Size = New System.Drawing.Size(72, 48)
+        Me.MuscleLeftArmLabel.TabIndex = 22
+        Me.MuscleLeftArmLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'MidTrunkLabel
+        'MuscleTrunkLabel
         '
-        Me.MidTrunkLabel.AutoSize = True
-        Me.MidTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MidTrunkLabel.Location = New System.Drawing.Point(440, 148)
-        Me.MidTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
-        Me.MidTrunkLabel.Name = "mT"
-        Me.MidTrunkLabel.Size = New System.Drawing.Size(73, 48)
-        Me.MidTrunkLabel.TabIndex = 23
-        Me.MidTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.MuscleTrunkLabel.AutoSize = True
+        Me.MuscleTrunkLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MuscleTrunkLabel.Location = New System.Drawing.Point(440, 148)
+        Me.MuscleTrunkLabel.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.MuscleTrunkLabel.Name = "mT"
+        Me.MuscleTrunkLabel.Size = New System.Drawing.Size(73, 48)
+        Me.MuscleTrunkLabel.TabIndex = 23
+        Me.MuscleTrunkLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'isAthIdx
         '

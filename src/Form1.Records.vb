@@ -77,38 +77,38 @@ Partial Public Class Form1
                 ' so no values from the previously shown record remain.
                 Try
 
-                    FrontRightLabel.Text = csvRec(id)(nDat(i)(12))
-                    RearRightLabel.Text = csvRec(id)(nDat(i)(13))
-                    MidRightLabel.Text = csvRec(id)(nDat(i)(14))
-                    FrontLeftLabel.Text = csvRec(id)(nDat(i)(15))
-                    RearLeftLabel.Text = csvRec(id)(nDat(i)(16))
-                    MidLeftLabel.Text = csvRec(id)(nDat(i)(17))
-                    FrontRightAltLabel.Text = csvRec(id)(nDat(i)(18))
-                    RearRightAltLabel.Text = csvRec(id)(nDat(i)(19))
-                    MidRightAltLabel.Text = csvRec(id)(nDat(i)(20))
-                    FrontLeftAltLabel.Text = csvRec(id)(nDat(i)(21))
-                    RearLeftAltLabel.Text = csvRec(id)(nDat(i)(22))
-                    MidLeftAltLabel.Text = csvRec(id)(nDat(i)(23))
-                    FrontTrunkLabel.Text = csvRec(id)(nDat(i)(24))
-                    RearTrunkLabel.Text = csvRec(id)(nDat(i)(25))
-                    MidTrunkLabel.Text = csvRec(id)(nDat(i)(26))
+                    FatRateRightLegLabel.Text = csvRec(id)(nDat(i)(12))
+                    FatMassRightLegLabel.Text = csvRec(id)(nDat(i)(13))
+                    MuscleRightLegLabel.Text = csvRec(id)(nDat(i)(14))
+                    FatRateLeftLegLabel.Text = csvRec(id)(nDat(i)(15))
+                    FatMassLeftLegLabel.Text = csvRec(id)(nDat(i)(16))
+                    MuscleLeftLegLabel.Text = csvRec(id)(nDat(i)(17))
+                    FatRateRightArmLabel.Text = csvRec(id)(nDat(i)(18))
+                    FatMassRightArmLabel.Text = csvRec(id)(nDat(i)(19))
+                    MuscleRightArmLabel.Text = csvRec(id)(nDat(i)(20))
+                    FatRateLeftArmLabel.Text = csvRec(id)(nDat(i)(21))
+                    FatMassLeftArmLabel.Text = csvRec(id)(nDat(i)(22))
+                    MuscleLeftArmLabel.Text = csvRec(id)(nDat(i)(23))
+                    FatRateTrunkLabel.Text = csvRec(id)(nDat(i)(24))
+                    FatMassTrunkLabel.Text = csvRec(id)(nDat(i)(25))
+                    MuscleTrunkLabel.Text = csvRec(id)(nDat(i)(26))
 
                 Catch ex As Exception
-                    FrontRightLabel.Text = ""
-                    RearRightLabel.Text = ""
-                    MidRightLabel.Text = ""
-                    FrontLeftLabel.Text = ""
-                    RearLeftLabel.Text = ""
-                    MidLeftLabel.Text = ""
-                    FrontRightAltLabel.Text = ""
-                    RearRightAltLabel.Text = ""
-                    MidRightAltLabel.Text = ""
-                    FrontLeftAltLabel.Text = ""
-                    RearLeftAltLabel.Text = ""
-                    MidLeftAltLabel.Text = ""
-                    FrontTrunkLabel.Text = ""
-                    RearTrunkLabel.Text = ""
-                    MidTrunkLabel.Text = ""
+                    FatRateRightLegLabel.Text = ""
+                    FatMassRightLegLabel.Text = ""
+                    MuscleRightLegLabel.Text = ""
+                    FatRateLeftLegLabel.Text = ""
+                    FatMassLeftLegLabel.Text = ""
+                    MuscleLeftLegLabel.Text = ""
+                    FatRateRightArmLabel.Text = ""
+                    FatMassRightArmLabel.Text = ""
+                    MuscleRightArmLabel.Text = ""
+                    FatRateLeftArmLabel.Text = ""
+                    FatMassLeftArmLabel.Text = ""
+                    MuscleLeftArmLabel.Text = ""
+                    FatRateTrunkLabel.Text = ""
+                    FatMassTrunkLabel.Text = ""
+                    MuscleTrunkLabel.Text = ""
                 End Try
             Case 2, 3
                 isOrgAge.Text = csvRec(id)(nDat(i)(12))
@@ -123,38 +123,38 @@ Partial Public Class Form1
                         isGoalFat.Text = ""
                     End If
                     isAthIdx.Text = csvRec(id)(nDat(i)(13))
-                    FrontRightLabel.Text = csvRec(id)(nDat(i)(14))
-                    RearRightLabel.Text = csvRec(id)(nDat(i)(15))
-                    MidRightLabel.Text = csvRec(id)(nDat(i)(16))
-                    FrontLeftLabel.Text = csvRec(id)(nDat(i)(17))
-                    RearLeftLabel.Text = csvRec(id)(nDat(i)(18))
-                    MidLeftLabel.Text = csvRec(id)(nDat(i)(19))
-                    FrontRightAltLabel.Text = csvRec(id)(nDat(i)(20))
-                    RearRightAltLabel.Text = csvRec(id)(nDat(i)(21))
-                    MidRightAltLabel.Text = csvRec(id)(nDat(i)(22))
-                    FrontLeftAltLabel.Text = csvRec(id)(nDat(i)(23))
-                    RearLeftAltLabel.Text = csvRec(id)(nDat(i)(24))
-                    MidLeftAltLabel.Text = csvRec(id)(nDat(i)(25))
-                    FrontTrunkLabel.Text = csvRec(id)(nDat(i)(26))
-                    RearTrunkLabel.Text = csvRec(id)(nDat(i)(27))
-                    MidTrunkLabel.Text = csvRec(id)(nDat(i)(28))
+                    FatRateRightLegLabel.Text = csvRec(id)(nDat(i)(14))
+                    FatMassRightLegLabel.Text = csvRec(id)(nDat(i)(15))
+                    MuscleRightLegLabel.Text = csvRec(id)(nDat(i)(16))
+                    FatRateLeftLegLabel.Text = csvRec(id)(nDat(i)(17))
+                    FatMassLeftLegLabel.Text = csvRec(id)(nDat(i)(18))
+                    MuscleLeftLegLabel.Text = csvRec(id)(nDat(i)(19))
+                    FatRateRightArmLabel.Text = csvRec(id)(nDat(i)(20))
+                    FatMassRightArmLabel.Text = csvRec(id)(nDat(i)(21))
+                    MuscleRightArmLabel.Text = csvRec(id)(nDat(i)(22))
+                    FatRateLeftArmLabel.Text = csvRec(id)(nDat(i)(23))
+                    FatMassLeftArmLabel.Text = csvRec(id)(nDat(i)(24))
+                    MuscleLeftArmLabel.Text = csvRec(id)(nDat(i)(25))
+                    FatRateTrunkLabel.Text = csvRec(id)(nDat(i)(26))
+                    FatMassTrunkLabel.Text = csvRec(id)(nDat(i)(27))
+                    MuscleTrunkLabel.Text = csvRec(id)(nDat(i)(28))
 
                 Catch ex As Exception
-                    FrontRightLabel.Text = ""
-                    RearRightLabel.Text = ""
-                    MidRightLabel.Text = ""
-                    FrontLeftLabel.Text = ""
-                    RearLeftLabel.Text = ""
-                    MidLeftLabel.Text = ""
-                    FrontRightAltLabel.Text = ""
-                    RearRightAltLabel.Text = ""
-                    MidRightAltLabel.Text = ""
-                    FrontLeftAltLabel.Text = ""
-                    RearLeftAltLabel.Text = ""
-                    MidLeftAltLabel.Text = ""
-                    FrontTrunkLabel.Text = ""
-                    RearTrunkLabel.Text = ""
-                    MidTrunkLabel.Text = ""
+                    FatRateRightLegLabel.Text = ""
+                    FatMassRightLegLabel.Text = ""
+                    MuscleRightLegLabel.Text = ""
+                    FatRateLeftLegLabel.Text = ""
+                    FatMassLeftLegLabel.Text = ""
+                    MuscleLeftLegLabel.Text = ""
+                    FatRateRightArmLabel.Text = ""
+                    FatMassRightArmLabel.Text = ""
+                    MuscleRightArmLabel.Text = ""
+                    FatRateLeftArmLabel.Text = ""
+                    FatMassLeftArmLabel.Text = ""
+                    MuscleLeftArmLabel.Text = ""
+                    FatRateTrunkLabel.Text = ""
+                    FatMassTrunkLabel.Text = ""
+                    MuscleTrunkLabel.Text = ""
                 End Try
 
             Case 7

@@ -110,21 +110,21 @@ Partial Public Class Form1
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents FrontRightLabel As System.Windows.Forms.Label
-    Friend WithEvents FrontLeftLabel As System.Windows.Forms.Label
-    Friend WithEvents FrontRightAltLabel As System.Windows.Forms.Label
-    Friend WithEvents FrontLeftAltLabel As System.Windows.Forms.Label
-    Friend WithEvents FrontTrunkLabel As System.Windows.Forms.Label
-    Friend WithEvents RearRightLabel As System.Windows.Forms.Label
-    Friend WithEvents RearLeftLabel As System.Windows.Forms.Label
-    Friend WithEvents RearRightAltLabel As System.Windows.Forms.Label
-    Friend WithEvents RearLeftAltLabel As System.Windows.Forms.Label
-    Friend WithEvents RearTrunkLabel As System.Windows.Forms.Label
-    Friend WithEvents MidRightLabel As System.Windows.Forms.Label
-    Friend WithEvents MidLeftLabel As System.Windows.Forms.Label
-    Friend WithEvents MidRightAltLabel As System.Windows.Forms.Label
-    Friend WithEvents MidLeftAltLabel As System.Windows.Forms.Label
-    Friend WithEvents MidTrunkLabel As System.Windows.Forms.Label
+    Friend WithEvents FatRateRightLegLabel As System.Windows.Forms.Label
+    Friend WithEvents FatRateLeftLegLabel As System.Windows.Forms.Label
+    Friend WithEvents FatRateRightArmLabel As System.Windows.Forms.Label
+    Friend WithEvents FatRateLeftArmLabel As System.Windows.Forms.Label
+    Friend WithEvents FatRateTrunkLabel As System.Windows.Forms.Label
+    Friend WithEvents FatMassRightLegLabel As System.Windows.Forms.Label
+    Friend WithEvents FatMassLeftLegLabel As System.Windows.Forms.Label
+    Friend WithEvents FatMassRightArmLabel As System.Windows.Forms.Label
+    Friend WithEvents FatMassLeftArmLabel As System.Windows.Forms.Label
+    Friend WithEvents FatMassTrunkLabel As System.Windows.Forms.Label
+    Friend WithEvents MuscleRightLegLabel As System.Windows.Forms.Label
+    Friend WithEvents MuscleLeftLegLabel As System.Windows.Forms.Label
+    Friend WithEvents MuscleRightArmLabel As System.Windows.Forms.Label
+    Friend WithEvents MuscleLeftArmLabel As System.Windows.Forms.Label
+    Friend WithEvents MuscleTrunkLabel As System.Windows.Forms.Label
     Friend WithEvents Pnl_mater As System.Windows.Forms.Panel
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Label44 As System.Windows.Forms.Label
