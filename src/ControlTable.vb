@@ -1,7 +1,3 @@
-Imports System.Drawing.Graphics
-Imports System.IO.File                  'ファイル操作のために必要
-Imports System.Runtime.InteropServices  'Win32APIを使用するために必要
-
 ''' <summary>
 ''' ctlTbl is a value type, so assigning it or passing it ByVal copies every field, and changes made
 ''' through a copy do not reach the original.

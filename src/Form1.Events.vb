@@ -1,5 +1,3 @@
-Imports System.Threading
-Imports System.IO.Ports
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,4 @@
 Option Explicit On
-Imports System.ComponentModel
-Imports System.Data.OleDb
-Imports Microsoft.VisualBasic.DateAndTime
 
 Partial Public Class Form1
 

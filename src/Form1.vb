@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports System.Threading
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
