@@ -271,9 +271,9 @@ Partial Public Class Form1
                 datbit = "@" & vbCr & vbLf
         End Select
 
-        ' False queues the command and True writes it at once. ForceSendCmd passes False, so its
-        ' fallback always queues.
-        If Not mode Then
+        ' sndQUEUE queues the command and sndDIRECT writes it at once. ForceSendCmd passes
+        ' sndQUEUE, so its fallback always queues.
+        If mode = sndQUEUE Then
             ' When the connection is down nothing is queued. Error 9 is shown and the port closed.
             If Not ControlTable.Con_St Then
                 ErrDisp(9)
@@ -323,7 +323,7 @@ Partial Public Class Form1
             Case Else
                 ' Other commands go through SendCmd in queued mode, so they are not written now
                 ' and flForSnd is left unchanged.
-                Return SendCmd(cmd, False)  ' Call Send Command
+                Return SendCmd(cmd, sndQUEUE)  ' Call Send Command
         End Select
         Debug.Print("Data Force Send(D)  -> " & sndcmd)
 

@@ -245,7 +245,7 @@ Partial Public Class Form1
                     If Ret = 0 Then
                         ControlTable.cntPrt -= 1S
                         If ControlTable.cntPrt > 0 Then
-                            SendCmd(cmdPTreq, True)
+                            SendCmd(cmdPTreq, sndDIRECT)
                         Else
                             ControlTable.printMode = False
                         End If
@@ -524,7 +524,7 @@ Partial Public Class Form1
                     If ControlTable.tScale = 5 Or ControlTable.tScale = 6 Or ControlTable.tScale = 7 Then
                         ' The end of the last measurement left its "S1" here; only a new reply counts.
                         bkrData = ""
-                        Call SendCmd(cmdSTQ, True)
+                        Call SendCmd(cmdSTQ, sndDIRECT)
 
                         Dim cntWait As Integer = 0
                         ' This loop blocks the UI thread and polls bkrData every 100 ms, so
@@ -561,7 +561,7 @@ Partial Public Class Form1
                                     Debug.Print("Response = {0}", bkrData)
                                     bkrData = ""
                                     cntWait = 0
-                                    Call SendCmd(cmdSTQ, True)
+                                    Call SendCmd(cmdSTQ, sndDIRECT)
                                 End If
                             End If
                         Loop
@@ -574,69 +574,69 @@ Partial Public Class Form1
                     ' "M1" is queued first for tScale 2, 3, 5, 6 and 7, and for tScale 4 only
                     ' outside Mode 0.
                     If ControlTable.tScale = 2 Or ControlTable.tScale = 3 Or ControlTable.tScale = 5 Or ControlTable.tScale = 6 Or ControlTable.tScale = 7 Then
-                        SendCmd(cmdPCmd, False)
+                        SendCmd(cmdPCmd, sndQUEUE)
 
                     ElseIf ControlTable.tScale = 4 Then
                         If Not ControlTable.Mode = 0 Then
-                            SendCmd(cmdPCmd, False)
+                            SendCmd(cmdPCmd, sndQUEUE)
                         End If
                     End If
-                    SendCmd(cmdPTset, False)
-                    SendCmd(cmdSEXset, False)
-                    SendCmd(cmdBDYset, False)
+                    SendCmd(cmdPTset, sndQUEUE)
+                    SendCmd(cmdSEXset, sndQUEUE)
+                    SendCmd(cmdBDYset, sndQUEUE)
                     ' Height handling depends on the model. For tScale 3 and 7, Mode 3 sends
                     ' cmdLENSkp and other modes send cmdLENEnt then cmdLENset. For tScale 5,
                     ' height is sent only outside Mode 3. All other models always send cmdLENset.
                     If ControlTable.tScale = 3 Then
                         If ControlTable.Mode = 3 Then
-                            SendCmd(cmdLENSkp, False)
+                            SendCmd(cmdLENSkp, sndQUEUE)
                         Else
-                            SendCmd(cmdLENEnt, False)
-                            SendCmd(cmdLENset, False)
+                            SendCmd(cmdLENEnt, sndQUEUE)
+                            SendCmd(cmdLENset, sndQUEUE)
                         End If
                     ElseIf ControlTable.tScale = 5 Then
                         If ControlTable.Mode <> 3 Then
-                            SendCmd(cmdLENset, False)
+                            SendCmd(cmdLENset, sndQUEUE)
                         End If
 
                     ElseIf ControlTable.tScale = 7 Then
                         If ControlTable.Mode = 3 Then
-                            SendCmd(cmdLENSkp, False)
+                            SendCmd(cmdLENSkp, sndQUEUE)
                         Else
-                            SendCmd(cmdLENEnt, False)
-                            SendCmd(cmdLENset, False)
+                            SendCmd(cmdLENEnt, sndQUEUE)
+                            SendCmd(cmdLENset, sndQUEUE)
                         End If
 
                     Else
-                        SendCmd(cmdLENset, False)
+                        SendCmd(cmdLENset, sndQUEUE)
                     End If
 
-                    SendCmd(cmdAGEset, False)
-                    SendCmd(cmdIDset, False)
+                    SendCmd(cmdAGEset, sndQUEUE)
+                    SendCmd(cmdIDset, sndQUEUE)
                     ' The ID is saved when the measurement starts, even if a later send fails.
                     My.Settings.ID_number = Me.ID_No.Text
 
                     If ControlTable.tScale = 1 And ControlTable.Mode = 2 Then
-                        SendCmd("D6", False)
-                        SendCmd(cmdBFWset, False)
-                        SendCmd(cmdEMWset, False)
+                        SendCmd("D6", sndQUEUE)
+                        SendCmd(cmdBFWset, sndQUEUE)
+                        SendCmd(cmdEMWset, sndQUEUE)
 
                     ElseIf ControlTable.tScale = 4 Then
-                        SendCmd(cmdGFset, False)
+                        SendCmd(cmdGFset, sndQUEUE)
                     End If
                     ' Waist is sent only to tScale 3, and only when My.Settings.West is on (set by
                     ' WestOn/WestOff).
                     If ControlTable.tScale = 3 Then
                         If My.Settings.West = True Then
-                            SendCmd(cmdWTEnt, False)
-                            SendCmd(cmdWESset, False)
+                            SendCmd(cmdWTEnt, sndQUEUE)
+                            SendCmd(cmdWESset, sndQUEUE)
                         Else
-                            SendCmd(cmdWTSkp, False)
+                            SendCmd(cmdWTSkp, sndQUEUE)
                         End If
                     End If
                     ' The UI switches to measuring only if the measurement request was queued. The
                     ' progress maximum is the queue length at this point.
-                    If SendCmd(cmdMEreq, False) Then
+                    If SendCmd(cmdMEreq, sndQUEUE) Then
                         Mes_Stop.Enabled = True
                         Mes_Start.Enabled = False
                         ControlTable.autoMode = 1
@@ -673,7 +673,7 @@ Partial Public Class Form1
             ErrDisp(10)
         Else
             ControlTable.printMode = True
-            SendCmd(cmdPTreq, True)
+            SendCmd(cmdPTreq, sndDIRECT)
         End If
     End Sub
     Private Sub DataClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataClear.Click

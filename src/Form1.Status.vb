@@ -221,8 +221,8 @@ Partial Public Class Form1
                     Case Else '//<<計測データの再読込み>>
                         Select Case ControlTable.tScale
                             Case 2
-                                SendCmd(cmdBZreq, True)
-                                SendCmd(cmdDWreq, True)
+                                SendCmd(cmdBZreq, sndDIRECT)
+                                SendCmd(cmdDWreq, sndDIRECT)
                         End Select
                 End Select
                 Debug.Print("Data Ana Flag 2 = " + CStr(ControlTable.flDatAna))
@@ -255,7 +255,7 @@ Partial Public Class Form1
                         ' nothing automatically.
                         If (ControlTable.cntPrt = 1) Or (ControlTable.cntPrt = 2) Then
                             ControlTable.printMode = True
-                            SendCmd(cmdPTreq, True) '//<<P1リセット>>
+                            SendCmd(cmdPTreq, sndDIRECT) '//<<P1リセット>>
                         End If
                         Print.Enabled = True
                 End Select
