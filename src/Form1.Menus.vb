@@ -304,10 +304,15 @@ Partial Public Class Form1
             ControlTable.DflNam = sFileName
             csvRecords.Clear()
             DtListView.Rows.Clear()
-            csvRead(ControlTable.FilNam, csvRecords, 1)
+            ' The emptied list is left as 新規 leaves it; ReDspCtl sets these again when the file loads.
+            ControlTable.cntDsp = 0
+            Counter.Text = "0/0"
+            Bt_Dwn.Enabled = False
+            Bt_Up.Enabled = False
             Try
-                ' An empty file has no csvRecords(0); the exception is caught below and reported
-                ' as a file with no readable data.
+                ' An empty file has no csvRecords(0), and a line csvRead can't parse throws; both
+                ' are caught below and reported as a file with no readable data.
+                csvRead(ControlTable.FilNam, csvRecords, 1)
                 If Not compSName(csvRecords(0)(0), ControlTable.tScale) Then  '   File Check
                     Dim sMsg = "ファイル「" & ControlTable.DflNam & "」は接続機種設定されている、" & tSclName(ControlTable.tScale) & "で作成されたファイルではないので読み込めません。"
                     MessageBox.Show(sMsg, "File Open Error!!", MessageBoxButtons.OK, MessageBoxIcon.Error)

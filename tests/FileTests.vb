@@ -50,7 +50,7 @@ Public Class FileTests
     End Function
 
     <Fact>
-    Public Sub OpenRefusesAnotherModelsFileAnEmptyFileAndAnEditedFile()
+    Public Sub OpenRefusesAnotherModelsFileAnEmptyFileAnEditedFileAndAnUnclosedQuote()
         Dim f = Start(3, 1)
         Try
             Dim other As String = Data("DC-320.csv")
@@ -63,9 +63,35 @@ Public Class FileTests
             Dim edited As String = Path.Combine(Work, "edited.csv")
             File.WriteAllLines(edited, lines.Select(Function(l) String.Join(",", l.Split(","c).Take(12))), ShiftJis)
             Assert.Equal("編集、加工されたデータは本ソフトでは読み込めません。", Refused(f, edited))
+            Dim unclosed As String = Path.Combine(Work, "unclosed.csv")
+            File.WriteAllLines(unclosed, {lines(0), lines(1).Replace("DC-320,,", "DC-320,,"""), lines(2)}, ShiftJis)
+            Assert.Equal("このファイルには読み込み可能なデータがありません。", Refused(f, unclosed))
         Finally
             Close(f)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ARefusalAfterBrowsingLeavesAnEmptyListThatTakesTheNextMeasurement()
+        Using scale As New StandIn("DC-320")
+            Dim f = Start(2, 1, scale.Port)
+            Try
+                MeasureTests.Connected(f)
+                Open(f, Data("DC-320.csv"))
+                Run(Sub() f.Bt_Up.PerformClick())
+                Refused(f, Data("DC-270.csv"))
+                Run(Sub()
+                        Assert.Equal("0/0", f.Counter.Text)
+                        Assert.False(f.Bt_Dwn.Enabled)
+                        Assert.False(f.Bt_Up.Enabled)
+                    End Sub)
+                MeasureTests.StartMeasuring(f)
+                MeasureTests.WaitForResult(f, 1)
+                Run(Sub() Assert.Equal("1/1", f.Counter.Text))
+            Finally
+                Close(f)
+            End Try
+        End Using
     End Sub
 
     <Fact>
