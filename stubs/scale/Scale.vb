@@ -167,7 +167,7 @@ Module Scale
         Dim now As Date = Date.Now
         Dim f As New List(Of String) From {"{0", "MO", model, "ID", Setting("D5", "0").Trim(""""c),
             If(model = "MC-780" OrElse model = "MC-980", "DT", "DA"), now.ToString("yyyy/MM/dd", Inv),
-            "TI", now.ToString("HH:mm", Inv), "Bt", Setting("D2", "0"), "GE", Setting("D1", If(mode = "M2", "2", "1")),
+            "TI", now.ToString("HH:mm", Inv), "Bt", Setting("D2", "0"), "GE", If(mode = "M2", "2", Setting("D1", "1")),
             "AG", CInt(Number("D4", "30")).ToString(Inv), "Hm", height.ToString("0.0", Inv)}
         If model = "DC-250" AndAlso profile.ContainsKey("D9") Then f.AddRange({"hE", Number("D9", "0").ToString("0.0", Inv)})
         f.AddRange({"Pt", clothes.ToString("0.0", Inv), "Wk", net.ToString("0.0", Inv), "FW", fat.ToString("0.0", Inv),
